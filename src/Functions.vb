@@ -1,0 +1,27 @@
+Imports System.Data.SqlClient
+Imports System.Drawing.Printing
+Imports CrystalDecisions.CrystalReports.Engine
+
+Module Functions
+
+    Public Sub datagradiviewwared2()
+        Try
+            ' With fewer than two rows this index is negative and throws, so the catch also skips
+            ' every column reorder below.
+            wared2.DataGridView1.FirstDisplayedScrollingRowIndex = wared2.DataGridView1.RowCount - 2
+            ' Needs at least 22 columns; a failure partway keeps only the positions already set.
+            wared2.DataGridView1.Columns.Item(20).DisplayIndex = 0
+            wared2.DataGridView1.Columns.Item(3).DisplayIndex = 1
+            wared2.DataGridView1.Columns.Item(2).DisplayIndex = 2
+            wared2.DataGridView1.Columns.Item(0).DisplayIndex = 3
+            wared2.DataGridView1.Columns.Item(1).DisplayIndex = 4
+            wared2.DataGridView1.Columns.Item(5).DisplayIndex = 5
+            wared2.DataGridView1.Columns.Item(14).DisplayIndex = 6
+            wared2.DataGridView1.Columns.Item(6).DisplayIndex = 7
+            wared2.DataGridView1.Columns.Item(4).DisplayIndex = 8
+            wared2.DataGridView1.Columns.Item(21).DisplayIndex = 9
+        Catch ex As Exception
+        End Try
+    End Sub
+
+End Module
