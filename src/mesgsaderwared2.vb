@@ -16,7 +16,7 @@ Public Class mesgsaderwared2
     Private Sub mesgsaderwared2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label4.Text = MDIParent1.ToolStripStatusLabel14.Text
         Label1.Text = saderwared3.TextBox13.Text
-        If saderwared3.CheckBox1.Checked = True Then
+        If saderwared3.CheckBox2.Checked = True Then
             Button1.Visible = False
             ' Adding zero days leaves today's date, formatted as yyyy/MM/dd for the label.
             TextBox1.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date()).ToString("yyyy/MM/dd")

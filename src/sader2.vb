@@ -427,6 +427,10 @@ Public Class sader2
             Using dt As DataTable = New DataTable
                 da.Fill(dt)
                 DataGridView1.DataSource = dt
+                ' barcode moves this to the last record and prints its number from TextBox13.
+                BindingSource1 = New BindingSource(dt, Nothing)
+                TextBox13.DataBindings.Clear()
+                TextBox13.DataBindings.Add("Text", BindingSource1, "HijriID")
             End Using
         End Using
 
@@ -566,7 +570,7 @@ Public Class sader2
     Private Sub GetBalance(ByVal username As String, ByVal password As String)
         Dim i As Integer = 0
 
-        Dim request As HttpWebRequest = CType(HttpWebRequest.Create("https://www.mobily.ws/api/balance.php"), HttpWebRequest)
+        Dim request As HttpWebRequest = CType(HttpWebRequest.Create(My.Settings.SmsGateway & "balance.php"), HttpWebRequest)
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"
 
@@ -620,7 +624,7 @@ Public Class sader2
     Public Function SendMessage(ByVal username As String, ByVal password As String, ByVal msg As String, ByVal sender As String, ByVal numbers As String) As String
         Dim i As Integer = 0
 
-        Dim request As HttpWebRequest = CType(HttpWebRequest.Create("https://www.mobily.ws/api/msgSend.php"), HttpWebRequest)
+        Dim request As HttpWebRequest = CType(HttpWebRequest.Create(My.Settings.SmsGateway & "msgSend.php"), HttpWebRequest)
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"
 

@@ -964,7 +964,7 @@ Public Class saderwared3
 
     Private Sub GetBalance(ByVal username As String, ByVal password As String)
         Dim res As Integer = 0
-        Dim url As String = "https://www.mobily.ws/api/balance.php"
+        Dim url As String = My.Settings.SmsGateway & "balance.php"
         Dim myHttpWebRequest As HttpWebRequest = CType(HttpWebRequest.Create(url), HttpWebRequest)
 
         myHttpWebRequest.Method = "POST"
@@ -1022,7 +1022,7 @@ Public Class saderwared3
 
 
         Dim res As Integer = 0
-        Dim url As String = "https://www.mobily.ws/api/msgSend.php"
+        Dim url As String = My.Settings.SmsGateway & "msgSend.php"
         Dim myHttpWebRequest As HttpWebRequest = _
 CType(HttpWebRequest.Create(url), HttpWebRequest)
         myHttpWebRequest.Method = "POST"

@@ -1,0 +1,8 @@
+''' <summary>
+''' The details of one record, filled by the window that opens it.
+''' </summary>
+Public Class BookInfo
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class

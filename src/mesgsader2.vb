@@ -1,0 +1,11 @@
+''' <summary>The notice after a new record in saderwared3; it prints no label.</summary>
+Public Class mesgsader2
+    Inherits mesg2
+
+    Public Sub New(ByVal Title As String, ByVal Message As String, Optional ByVal Image As Image = Nothing)
+        MyBase.New(Title, Message, Image)
+    End Sub
+
+    Protected Overrides Sub PrintLabel()
+    End Sub
+End Class

@@ -1,0 +1,9 @@
+''' <summary>The editing window of warededite2 for the current year's outgoing records.</summary>
+Public Class saderedit2
+    Inherits warededite2
+
+    Public Sub New()
+        RecordType = "صادر"
+        Text = "تعديل الصادر"
+    End Sub
+End Class

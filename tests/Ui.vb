@@ -1,0 +1,85 @@
+''' <summary>
+''' Runs a test's body on a UI thread of its own, from a fresh database made from the shipped schema,
+''' and closes the modal windows it opens (message boxes and dialogs), recording their text.
+''' </summary>
+Public Class Ui
+    Implements IDisposable
+    ''' <summary>Each modal window seen, as its caption, " | " and its text or its name.</summary>
+    Public ReadOnly Seen As New List(Of String)
+    ''' <summary>Called with each modal window before it is closed; it may close the window itself.</summary>
+    Public OnDialog As Action(Of Form)
+    Private ReadOnly timer As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        AddHandler timer.Tick, AddressOf CloseModals
+        timer.Start()
+    End Sub
+
+    Private Sub CloseModals(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Modal AndAlso f.Visible AndAlso Not f.IsDisposed Then
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Seen.Add(f.Text & " | " & If(text Is Nothing, f.Name, text.GetValue(f)))
+                If OnDialog IsNot Nothing AndAlso text Is Nothing Then OnDialog(f)
+                If f.Visible Then f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Whether a modal window whose caption or text contains this was seen.</summary>
+    Public Function Saw(ByVal part As String) As Boolean
+        Return Seen.Any(Function(s) s.Contains(part))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+
+    ''' <summary>Runs the body signed in as the user, on a new thread with its own default forms.</summary>
+    Public Shared Sub Run(ByVal body As Action(Of Ui), Optional ByVal user As String = "admin")
+        Dim failure As Exception = Nothing
+        Dim thread As New Threading.Thread(
+            Sub()
+                Using ui As New Ui
+                    Try
+                        conn.Close()
+                        File.Delete(DataFile)
+                        fusername = user
+                        body(ui)
+                    Catch ex As Exception
+                        failure = ex
+                    Finally
+                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                            f.Dispose()
+                        Next
+                        conn.Close()
+                    End Try
+                End Using
+            End Sub)
+        thread.SetApartmentState(Threading.ApartmentState.STA)
+        thread.Start()
+        thread.Join()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Runs one SQL statement with positional values straight on the database file.</summary>
+    Public Shared Function Sql(ByVal text As String, ParamArray values() As Object) As Object
+        If Not File.Exists(DataFile) Then conn.Open() : conn.Close()
+        Using db As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & DataFile)
+            db.Open()
+            Dim cmd As New Mono.Data.Sqlite.SqliteCommand(text, db)
+            For Each v In values
+                cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Lets the form's timers and painting run for a while.</summary>
+    Public Shared Sub Pump(Optional ByVal milliseconds As Integer = 300)
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do While sw.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+        Loop
+    End Sub
+End Class
