@@ -201,7 +201,9 @@ Public Class sader2
         ToolStripLabel10.Text = (DataGridView1.Rows.Count - 1)
         ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
 
-        DataGridView1.CurrentCell = DataGridView1(0, DataGridView1.Rows.Count - 1)
+        ' Scrolls to the new row at the end. Making it the current cell of this sorted grid
+        ' overflows the stack of Mono's DataGridView.
+        DataGridView1.FirstDisplayedScrollingRowIndex = DataGridView1.Rows.Count - 1
 
     End Sub
     ''' <summary>
@@ -428,7 +430,7 @@ Public Class sader2
                 da.Fill(dt)
                 DataGridView1.DataSource = dt
                 ' barcode moves this to the last record and prints its number from TextBox13.
-                BindingSource1 = New BindingSource(dt, Nothing)
+                BindingSource1 = New BindingSource(New DataView(dt), Nothing)
                 TextBox13.DataBindings.Clear()
                 TextBox13.DataBindings.Add("Text", BindingSource1, "HijriID")
             End Using

@@ -286,7 +286,9 @@ Public Class saderwared3
             ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
 
 
-            DataGridView1.CurrentCell = DataGridView1.Item(0, DataGridView1.Rows.Count - 1)
+            ' Scrolls to the new row at the end. Making it the current cell of this hidden grid
+            ' throws in Mono's DataGridView.
+            DataGridView1.FirstDisplayedScrollingRowIndex = DataGridView1.Rows.Count - 1
 
 
             ToolStripLabel6.Text = MDIParent1.TextBox8.Text

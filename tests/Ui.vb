@@ -8,6 +8,10 @@ Public Class Ui
     Public ReadOnly Seen As New List(Of String)
     ''' <summary>Called with each modal window before it is closed; it may close the window itself.</summary>
     Public OnDialog As Action(Of Form)
+    ''' <summary>What the program wrote to standard output, where the printer stand-in prints.</summary>
+    Public ReadOnly Printed As New StringWriter
+    ''' <summary>The current Hijri year, as the entry windows number records.</summary>
+    Public Shared ReadOnly Year As Integer = New Globalization.HijriCalendar().GetYear(Date.Now)
     Private ReadOnly timer As New Timer With {.Interval = 100}
 
     Public Sub New()
@@ -38,6 +42,7 @@ Public Class Ui
     ''' <summary>Runs the body signed in as the user, on a new thread with its own default forms.</summary>
     Public Shared Sub Run(ByVal body As Action(Of Ui), Optional ByVal user As String = "admin")
         Dim failure As Exception = Nothing
+        Dim out = Console.Out
         Dim thread As New Threading.Thread(
             Sub()
                 Using ui As New Ui
@@ -45,6 +50,7 @@ Public Class Ui
                         conn.Close()
                         File.Delete(DataFile)
                         fusername = user
+                        Console.SetOut(ui.Printed)
                         body(ui)
                     Catch ex As Exception
                         failure = ex
@@ -59,6 +65,7 @@ Public Class Ui
         thread.SetApartmentState(Threading.ApartmentState.STA)
         thread.Start()
         thread.Join()
+        Console.SetOut(out)
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -73,6 +80,33 @@ Public Class Ui
             Next
             Return cmd.ExecuteScalar()
         End Using
+    End Function
+
+    ''' <summary>Adds a record to Tab1 straight on the database file.</summary>
+    Public Shared Sub AddRecord(ByVal id As Integer, ByVal hijriId As Integer, Optional ByVal type As String = "وارد", Optional ByVal year As Integer = 0,
+                                Optional ByVal subject As String = "موضوع", Optional ByVal folder As String = "7", Optional ByVal idCard As String = "0",
+                                Optional ByVal settled As Integer = 0, Optional ByVal arrival As String = "1447/01/01")
+        Sql("insert into Tab1 (ID, Name, Phone, asd1, asd2, asd3, asd4, asd5, asd11, asd13, asd17, HijriYear, HijriID, asd18) values (?, ?, 'جهة', '1447/01/01', ?, '0', ?, 'ملاحظة', ?, ?, ?, ?, ?, ?)",
+            id, arrival, "T" & id, subject, folder, type, settled, If(year = 0, Ui.Year, year), hijriId, idCard)
+    End Sub
+
+    ''' <summary>Presses a key in a form as its ProcessCmdKey sees it.</summary>
+    Public Shared Function Key(ByVal form As Form, ByVal keyData As Keys) As Boolean
+        Dim msg = Message.Create(form.Handle, &H100, New IntPtr(keyData), IntPtr.Zero)
+        Return form.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {msg, keyData})
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method.</summary>
+    Public Shared Sub Raise(ByVal control As Object, ByVal method As String, ByVal args As EventArgs)
+        Dim m = control.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) x.Name = method AndAlso x.GetParameters().Length = 1)
+        m.Invoke(control, New Object() {args})
+    End Sub
+
+    ''' <summary>Types one character into a text box; true when the box refused it.</summary>
+    Public Shared Function Press(ByVal box As TextBox, ByVal ch As Char) As Boolean
+        Dim args As New KeyPressEventArgs(ch)
+        Raise(box, "OnKeyPress", args)
+        Return args.Handled
     End Function
 
     ''' <summary>Lets the form's timers and painting run for a while.</summary>
