@@ -622,19 +622,22 @@ Public Class saderwared3
             ' TextBox13 is bound to HijriID with OnPropertyChanged, so typing the search value
             ' writes it into the current row. RejectChanges discards that, and any other pending
             ' edit, before and after filtering.
+            ' The typed number is kept before RejectChanges puts the row's own HijriID back
+            ' into TextBox13.
+            Dim wanted As String = TextBox13.Text.Trim()
             DataSet1.RejectChanges()
             Button4.Visible = False
             Button3.Visible = True
-            If TextBox13.Text.Trim() = "" Then
+            If wanted = "" Then
                 TextBox13.Text = ""
                 TextBox13.Focus()
                 DataSet1.RejectChanges()
                 Exit Sub
             End If
-            If IsNumeric(TextBox13.Text.Trim()) Then
+            If IsNumeric(wanted) Then
                 ' The filter compares as text. Non-numeric input skips this line and leaves the
                 ' previous Filter in effect.
-                BindingSource1.Filter = "HijriID='" & TextBox13.Text.Trim() & "'"
+                BindingSource1.Filter = "HijriID='" & wanted & "'"
 
             End If
             ' Count reflects the filtered view, so 0 means no record matched.

@@ -108,7 +108,7 @@ Public Class EntryTests
                                  End Sub
                    w.DataGridView1.CurrentCell = w.DataGridView1(5, 0)
                    Ui.Raise(w.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(5, 0))
-                   Assert.Equal("1447/01/01|جهة|T1|طلب إجازة|9|0", shown)
+                   Assert.Equal("1447/01/01|جهة|101|طلب إجازة|9|0", shown)
                End Sub)
     End Sub
 

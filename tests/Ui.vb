@@ -87,7 +87,7 @@ Public Class Ui
                                 Optional ByVal subject As String = "موضوع", Optional ByVal folder As String = "7", Optional ByVal idCard As String = "0",
                                 Optional ByVal settled As Integer = 0, Optional ByVal arrival As String = "1447/01/01")
         Sql("insert into Tab1 (ID, Name, Phone, asd1, asd2, asd3, asd4, asd5, asd11, asd13, asd17, HijriYear, HijriID, asd18) values (?, ?, 'جهة', '1447/01/01', ?, '0', ?, 'ملاحظة', ?, ?, ?, ?, ?, ?)",
-            id, arrival, "T" & id, subject, folder, type, settled, If(year = 0, Ui.Year, year), hijriId, idCard)
+            id, arrival, CStr(100 + id), subject, folder, type, settled, If(year = 0, Ui.Year, year), hijriId, idCard)
     End Sub
 
     ''' <summary>Presses a key in a form as its ProcessCmdKey sees it.</summary>
