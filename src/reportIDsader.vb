@@ -3,6 +3,7 @@ Public Class reportIDsader
     Inherits reportshowID
 
     Public Sub New()
+        Name = "reportIDsader"
         RecordType = "صادر"
         Text = "الطباعة بالمجلد - الصادر"
     End Sub

@@ -3,6 +3,7 @@ Public Class saderedit2
     Inherits warededite2
 
     Public Sub New()
+        Name = "saderedit2"
         RecordType = "صادر"
         Text = "تعديل الصادر"
     End Sub

@@ -108,6 +108,8 @@ Public Class serchIDnachonalty
             DataAdapter1.Fill(ds, "Tab1")
             conn.Close()
 
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
 
@@ -140,6 +142,8 @@ Public Class serchIDnachonalty
             DataAdapter1.SelectCommand.Parameters.AddWithValue("@HijriYear", "%" & Trim(TextBox2.Text) & "%")
             conn.Open()
             DataAdapter1.Fill(ds, "Tab1")
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

@@ -107,6 +107,8 @@ Public Class serch_id
             ds.Clear()
             dataadapter.Fill(ds, "Tab1")
             conn.Close()
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
 
@@ -146,6 +148,8 @@ Public Class serch_id
             dataadapter.SelectCommand.Parameters.AddWithValue("?", "%" & Trim(TextBox2.Text) & "%")
             conn.Open()
             dataadapter.Fill(ds, "Tab1")
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

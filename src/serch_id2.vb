@@ -106,6 +106,8 @@ Public Class serch_id2
 
             com1.Fill(ds, "Tab1")
             conn.Close()
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             DataGridView1.Columns(6).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -138,6 +140,8 @@ Public Class serch_id2
             com.SelectCommand.Parameters.AddWithValue("?", "%" & Trim(TextBox2.Text) & "%")
             conn.Open()
             com.Fill(ds, "Tab1")
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

@@ -101,6 +101,8 @@ Public Class serch_subject
 
             DataAdapter.Fill(ds, "Tab1")
             conn.Close()
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             DataGridView1.Columns(6).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -133,6 +135,8 @@ Public Class serch_subject
 
             conn.Open()
             DataAdapter.Fill(ds, "Tab1")
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

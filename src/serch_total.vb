@@ -86,6 +86,8 @@ Public Class serch_total
             ds.Clear()
             DataAdapter1.Fill(ds, "Tab1")
             conn.Close()
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
 
@@ -120,6 +122,8 @@ Public Class serch_total
 
             conn.Open()
             DataAdapter.Fill(ds, "Tab1")
+            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()
