@@ -8,7 +8,12 @@ Public Class barcodesiting
     Dim BindingSource1 As BindingSource
 
     Private Sub barcodesiting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Load runs at each opening of the dialog, so the row is read and bound anew.
         conn.Close()
+        DataSet1 = New DataSet
+        For Each bound As Control In New Control() {CheckBox1, CheckBox2, CheckBox3, TextBox1, TextBox2, TextBox3}
+            bound.DataBindings.Clear()
+        Next
         DataAdapter1 = New OleDb.OleDbDataAdapter(" SELECT  * from Tab2 order by id", conn)
         Dim builder As New OleDb.OleDbCommandBuilder(DataAdapter1)
         DataAdapter1.Fill(DataSet1, "Tab2")

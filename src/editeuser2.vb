@@ -8,7 +8,9 @@ Public Class editeuser2
     Dim DataAdapter1 As OleDb.OleDbDataAdapter
 
     Private Sub editeuser2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Load runs at each opening of the dialog, so the rows are read anew.
         conn.Close()
+        DataSet1 = New DataSet
         ' Every column but the password.
         DataAdapter1 = New OleDb.OleDbDataAdapter("select tid, fuser, isadmin, can_useapp, can_add, can_add2, can_add3, can_edit, can_del, can_updateps, asd, asd3, asd4, " &
             "can_print, can_print1, asd5, can_bukup, can_pic, can_save, can_watch, can_number1, can_barcode, can_number2, can_bukup2, serchid from fusers order by tid", conn)

@@ -9,7 +9,9 @@ Public Class warededite2
     Dim BindingSource1 As BindingSource
 
     Private Sub warededite2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Load runs at each opening of the dialog, so the rows are read anew.
         conn.Close()
+        DataSet1 = New DataSet
         Dim cmd As New OleDb.OleDbCommand("select * from Tab1 where HijriYear = ? and asd13 = ? order by ID", conn)
         cmd.Parameters.AddWithValue("@HijriYear", New Globalization.HijriCalendar().GetYear(Date.Now))
         cmd.Parameters.AddWithValue("@asd13", RecordType)

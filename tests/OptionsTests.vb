@@ -86,4 +86,24 @@ Public Class OptionsTests
                    Assert.Empty(ui.Seen)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DialogsOpenedAgainReadTheirDataAnew()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1)
+                   Dim o = Open()
+                   Dim shown As New List(Of String)
+                   ui.OnDialog = Sub(f)
+                                     If TypeOf f Is barcodesiting Then shown.Add(DirectCast(f, barcodesiting).TextBox3.Text)
+                                     If TypeOf f Is warededite2 Then shown.Add(DirectCast(f, warededite2).DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                                 End Sub
+                   o.Button2.PerformClick()
+                   o.Button12.PerformClick()
+                   Ui.Sql("update Tab2 set n = 'OFFICE'")
+                   Ui.AddRecord(2, 2)
+                   o.Button2.PerformClick()
+                   o.Button12.PerformClick()
+                   Assert.Equal({"", "1", "OFFICE", "2"}, shown)
+               End Sub)
+    End Sub
 End Class
