@@ -1,18 +1,26 @@
 ''' <summary>SMS notices and balance against the gateway stand-in, started on this machine.</summary>
 Public Class SmsTests
-    ''' <summary>Starts the gateway with one account (0500000000, password pw) and points the program at it.</summary>
-    Private Shared Function StartGateway(ByVal balance As Integer) As Diagnostics.Process
+    ''' <summary>
+    ''' Runs the body with the gateway started for one account (0500000000, password pw, balance 10)
+    ''' and the program pointed at it; the gateway is stopped afterwards.
+    ''' </summary>
+    Private Shared Sub WithGateway(ByVal body As Action(Of Diagnostics.Process))
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port = DirectCast(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
-        Dim gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", "SmsGateway.exe " & port & " 0500000000:pw:" & balance) With {
+        Dim gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", "SmsGateway.exe " & port & " 0500000000:pw:10") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
         gateway.StandardOutput.ReadLine()
         MySettings.Default.SmsGateway = "http://127.0.0.1:" & port & "/api/"
         Ui.Sql("update Tab2 set g = 1, m = '0500000000', p = ?, n = 'OFFICE'", "pw")
-        Return gateway
-    End Function
+        Try
+            body(gateway)
+        Finally
+            gateway.Kill()
+            gateway.Dispose()
+        End Try
+    End Sub
 
     Private Shared Function Delivered(ByVal gateway As Diagnostics.Process, ByVal count As Integer) As List(Of String)
         Dim lines As New List(Of String)
@@ -25,31 +33,27 @@ Public Class SmsTests
     <Fact>
     Public Sub Sader2SendsTheNoticeAgainAndShowsTheBalanceGoneDown()
         Ui.Run(Sub(ui)
-                   Using gateway = StartGateway(10)
-                       Try
-                           MyProject.Forms.MDIParent1.Show()
-                           MyProject.Forms.MDIParent1.Button2.PerformClick()
-                           Dim s = MyProject.Forms.sader2
-                           s.TextBox16.Text = "1447/05/03"
-                           s.TextBox17.Text = "وزارة"
-                           s.CheckBox3.Checked = True
-                           Ui.Pump()
-                           s.txtNumbers.Text = "0551111111,0552222222"
-                           s.Button4.PerformClick()
-                           Assert.True(ui.Saw("تم ارسال الرسالة"))
-                           Assert.Equal({"to 0551111111 from OFFICE: 1447/05/03-وزارة-برقم-1", "to 0552222222 from OFFICE: 1447/05/03-وزارة-برقم-1"}, Delivered(gateway, 2))
-                           s.TextBox16.Text = "1447/05/04"
-                           s.TextBox17.Text = "هيئة"
-                           s.txtNumbers.Text = "0553333333"
-                           Ui.Pump()
-                           s.Button1.PerformClick()
-                           Assert.Equal({"to 0553333333 from OFFICE: 1447/05/04-هيئة-برقم-2"}, Delivered(gateway, 1))
-                           s.TButton1.PerformClick()
-                           Assert.Equal("7", s.ToolStripLabel13.Text)
-                       Finally
-                           gateway.Kill()
-                       End Try
-                   End Using
+                   WithGateway(Sub(gateway)
+                               MyProject.Forms.MDIParent1.Show()
+                               MyProject.Forms.MDIParent1.Button2.PerformClick()
+                               Dim s = MyProject.Forms.sader2
+                               s.TextBox16.Text = "1447/05/03"
+                               s.TextBox17.Text = "وزارة"
+                               s.CheckBox3.Checked = True
+                               Ui.Pump()
+                               s.txtNumbers.Text = "0551111111,0552222222"
+                               s.Button4.PerformClick()
+                               Assert.True(ui.Saw("تم ارسال الرسالة"))
+                               Assert.Equal({"to 0551111111 from OFFICE: 1447/05/03-وزارة-برقم-1", "to 0552222222 from OFFICE: 1447/05/03-وزارة-برقم-1"}, Delivered(gateway, 2))
+                               s.TextBox16.Text = "1447/05/04"
+                               s.TextBox17.Text = "هيئة"
+                               s.txtNumbers.Text = "0553333333"
+                               Ui.Pump()
+                               s.Button1.PerformClick()
+                               Assert.Equal({"to 0553333333 from OFFICE: 1447/05/04-هيئة-برقم-2"}, Delivered(gateway, 1))
+                               s.TButton1.PerformClick()
+                               Assert.Equal("7", s.ToolStripLabel13.Text)
+                               End Sub)
                End Sub)
     End Sub
 
@@ -57,64 +61,56 @@ Public Class SmsTests
     Public Sub Saderwared3SendsForNewAndFoundRecordsAndShowsTheBalance()
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 4)
-                   Using gateway = StartGateway(10)
-                       Try
-                           MyProject.Forms.MDIParent1.Show()
-                           MyProject.Forms.MDIParent1.Button3.PerformClick()
-                           Dim s = MyProject.Forms.saderwared3
-                           Ui.Key(s, Keys.F1)
-                           s.TextBox1.Text = "777"
-                           s.TextBox16.Text = "1447/06/01"
-                           s.TextBox17.Text = "البلدية"
-                           s.CheckBox3.Checked = True
-                           Ui.Pump()
-                           s.Controls.Find("TextBox27", True)(0).Text = "0551111111"
-                           Ui.Raise(s.Button4, "OnEnter", EventArgs.Empty)
-                           Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
-                           s.Button5.PerformClick()
-                           Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
-                           Ui.Key(s, Keys.F2)
-                           s.TextBox13.Text = "4"
-                           Ui.Key(s, Keys.F2)
-                           s.Controls.Find("txtNumbers", True)(0).Text = "0552222222"
-                           s.Button1.PerformClick()
-                           Assert.Equal({"to 0552222222 from OFFICE: --برقم-4"}, Delivered(gateway, 1))
-                           s.ToolStripLabel12.PerformClick()
-                           Assert.Equal("7", s.ToolStripLabel13.Text)
-                       Finally
-                           gateway.Kill()
-                       End Try
-                   End Using
+                   WithGateway(Sub(gateway)
+                               MyProject.Forms.MDIParent1.Show()
+                               MyProject.Forms.MDIParent1.Button3.PerformClick()
+                               Dim s = MyProject.Forms.saderwared3
+                               Ui.Key(s, Keys.F1)
+                               s.TextBox1.Text = "777"
+                               s.TextBox16.Text = "1447/06/01"
+                               s.TextBox17.Text = "البلدية"
+                               s.CheckBox3.Checked = True
+                               Ui.Pump()
+                               s.Controls.Find("TextBox27", True)(0).Text = "0551111111"
+                               Ui.Raise(s.Button4, "OnEnter", EventArgs.Empty)
+                               Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
+                               s.Button5.PerformClick()
+                               Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
+                               Ui.Key(s, Keys.F2)
+                               s.TextBox13.Text = "4"
+                               Ui.Key(s, Keys.F2)
+                               s.Controls.Find("txtNumbers", True)(0).Text = "0552222222"
+                               s.Button1.PerformClick()
+                               Assert.Equal({"to 0552222222 from OFFICE: --برقم-4"}, Delivered(gateway, 1))
+                               s.ToolStripLabel12.PerformClick()
+                               Assert.Equal("7", s.ToolStripLabel13.Text)
+                               End Sub)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub AWrongPasswordAndAnEmptySenderComeBackWithTheirMessages()
         Ui.Run(Sub(ui)
-                   Using gateway = StartGateway(10)
-                       Try
-                           Ui.Sql("update Tab2 set p = 'wrong'")
-                           MyProject.Forms.MDIParent1.Show()
-                           MyProject.Forms.MDIParent1.Button2.PerformClick()
-                           Dim s = MyProject.Forms.sader2
-                           s.CheckBox3.Checked = True
-                           Ui.Pump()
-                           s.txtNumbers.Text = "0551111111"
-                           s.Button1.PerformClick()
-                           Assert.True(ui.Saw("هناك خطأ في كلمة المرور"), String.Join(";", ui.Seen))
-                           s.Dispose()
-                           Ui.Sql("update Tab2 set p = 'pw', n = ''")
-                           MyProject.Forms.sader2.Show()
-                           s = MyProject.Forms.sader2
-                           s.CheckBox3.Checked = True
-                           Ui.Pump()
-                           s.txtNumbers.Text = "0551111111"
-                           s.Button1.PerformClick()
-                           Assert.True(ui.Saw("لا تحتوي على إسم مرسل"), String.Join(";", ui.Seen))
-                       Finally
-                           gateway.Kill()
-                       End Try
-                   End Using
+                   WithGateway(Sub(gateway)
+                               Ui.Sql("update Tab2 set p = 'wrong'")
+                               MyProject.Forms.MDIParent1.Show()
+                               MyProject.Forms.MDIParent1.Button2.PerformClick()
+                               Dim s = MyProject.Forms.sader2
+                               s.CheckBox3.Checked = True
+                               Ui.Pump()
+                               s.txtNumbers.Text = "0551111111"
+                               s.Button1.PerformClick()
+                               Assert.True(ui.Saw("هناك خطأ في كلمة المرور"), String.Join(";", ui.Seen))
+                               s.Dispose()
+                               Ui.Sql("update Tab2 set p = 'pw', n = ''")
+                               MyProject.Forms.sader2.Show()
+                               s = MyProject.Forms.sader2
+                               s.CheckBox3.Checked = True
+                               Ui.Pump()
+                               s.txtNumbers.Text = "0551111111"
+                               s.Button1.PerformClick()
+                               Assert.True(ui.Saw("لا تحتوي على إسم مرسل"), String.Join(";", ui.Seen))
+                               End Sub)
                End Sub)
     End Sub
 End Class
