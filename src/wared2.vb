@@ -387,7 +387,7 @@ Public Class wared2
             bar7.Text = MDIParent1.TextBox1.Text
             barbookname.Text = TextBox15.Text
             barbnum.Text = TextBox5.Text
-            bar2date.Text = "*" + Label2.Text.Trim + "*"
+            bar2date.Text = "*" + TextBox1.Text.Trim + "*"
             bar3now.Text = MDIParent1.ToolStripStatusLabel14.Text
             bar7new.Text = TextBox1.Text
 

@@ -63,6 +63,7 @@ Public Class EntryTests
                    Assert.Contains("Text1: وارد", printed)
                    Assert.Contains("Text2: 1447/05/02", printed)
                    Assert.Contains("Text9: 555", printed)
+                   Assert.Contains("Text5: *555*", printed)
                    Assert.Contains("Text6: " & Date.Now.ToString("yyyy/MM/dd"), printed)
                End Sub)
     End Sub
