@@ -12,7 +12,7 @@ Public Class SmsTests
         Dim gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", "SmsGateway.exe " & port & " 0500000000:pw:10") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
         gateway.StandardOutput.ReadLine()
-        MySettings.Default.SmsGateway = "http://127.0.0.1:" & port & "/api/"
+        MySettings.Default("SmsGateway") = "http://127.0.0.1:" & port & "/api/"
         Ui.Sql("update Tab2 set g = 1, m = '0500000000', p = ?, n = 'OFFICE'", "pw")
         Try
             body(gateway)
@@ -29,6 +29,63 @@ Public Class SmsTests
         Next
         Return lines
     End Function
+
+    ''' <summary>
+    ''' In the program's own domain, once its first window is up: signs in, opens sader2, asks the
+    ''' balance, keeps what sader2 shows and closes the program.
+    ''' </summary>
+    Public Shared Sub AskTheBalanceOnceStarted()
+        Dim hook As EventHandler = Nothing
+        hook = Sub()
+                   RemoveHandler Application.Idle, hook
+                   Dim login = MyProject.Forms.LoginSecorty1
+                   Try
+                       login.TextBox1.Text = "admin"
+                       login.TextBox2.Text = "admin"
+                       login.Button1.PerformClick()
+                       MyProject.Forms.MDIParent1.Button2.PerformClick()
+                       MyProject.Forms.sader2.TButton1.PerformClick()
+                       AppDomain.CurrentDomain.SetData("balance", MyProject.Forms.sader2.ToolStripLabel13.Text)
+                   Finally
+                       login.Close()
+                   End Try
+               End Sub
+        AddHandler Application.Idle, hook
+    End Sub
+
+    <Fact>
+    Public Sub TheProgramTakesTheGatewayFromItsConfigFile()
+        conn.Close()
+        File.Delete(DataFile)
+        WithGateway(Sub(gateway)
+                        Dim config = File.ReadAllText("SaderWared.exe.config")
+                        Dim balance As Object = Nothing
+                        Try
+                            File.WriteAllText("SaderWared.exe.config", config.Replace("https://www.mobily.ws/api/", MySettings.Default.SmsGateway))
+                            ' Started as SaderWared.exe in a domain of its own, the program reads its settings from SaderWared.exe.config.
+                            Dim program As New Threading.Thread(
+                                Sub()
+                                    Dim domain = AppDomain.CreateDomain("SaderWared", Nothing, New AppDomainSetup With {
+                                        .ApplicationBase = Path.GetFullPath("."), .ConfigurationFile = Path.GetFullPath("SaderWared.exe.config")})
+                                    Try
+                                        domain.DoCallBack(AddressOf AskTheBalanceOnceStarted)
+                                        domain.ExecuteAssembly(Path.GetFullPath("SaderWared.exe"))
+                                        balance = domain.GetData("balance")
+                                    Catch ex As Exception
+                                        balance = ex
+                                    End Try
+                                    AppDomain.Unload(domain)
+                                End Sub)
+                            program.SetApartmentState(Threading.ApartmentState.STA)
+                            program.Start()
+                            program.Join()
+                        Finally
+                            File.WriteAllText("SaderWared.exe.config", config)
+                        End Try
+                        Assert.Equal(Of Object)("10", balance)
+                    End Sub)
+    End Sub
+
 
     <Fact>
     Public Sub Sader2SendsTheNoticeAgainAndShowsTheBalanceGoneDown()

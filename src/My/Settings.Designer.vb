@@ -18,15 +18,12 @@ Namespace My
         End Property
 
         ''' <summary>The SMS gateway's base address; msgSend.php and balance.php are under it.</summary>
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("https://www.mobily.ws/api/")> _
-        Public Property SmsGateway() As String
+        Public ReadOnly Property SmsGateway() As String
             Get
                 Return CType(Me("SmsGateway"), String)
             End Get
-            Set(ByVal value As String)
-                Me("SmsGateway") = value
-            End Set
         End Property
     End Class
 End Namespace
