@@ -37,6 +37,12 @@ Public Class serchIDnachonalty
         ' which the query then matches anywhere inside HijriYear.
         TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
 
+        ' Mono does not size rows to their font, and draws no text taller than the row. Set on rows
+        ' already there, AutoSizeRowsMode shrinks them to the default font, so it comes before them.
+        ' Its grid also loses a row when ds is refilled while it offers a new row.
+        DataGridView1.RowTemplate.Height = 30
+        DataGridView1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
+        DataGridView1.AllowUserToAddRows = False
         DataGridView1.DataSource = BindingSource1
         DataGridView1.DataMember = "Tab1"
         Try
@@ -108,8 +114,6 @@ Public Class serchIDnachonalty
             DataAdapter1.Fill(ds, "Tab1")
             conn.Close()
 
-            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
-            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
 
@@ -142,8 +146,6 @@ Public Class serchIDnachonalty
             DataAdapter1.SelectCommand.Parameters.AddWithValue("@HijriYear", "%" & Trim(TextBox2.Text) & "%")
             conn.Open()
             DataAdapter1.Fill(ds, "Tab1")
-            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
-            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

@@ -43,6 +43,12 @@ Public Class serch_id
         TextBox2.Text = DateAdd(DateInterval.Day, 0, DateTime.Now.Date()).ToString("yyyy")
 
 
+        ' Mono does not size rows to their font, and draws no text taller than the row. Set on rows
+        ' already there, AutoSizeRowsMode shrinks them to the default font, so it comes before them.
+        ' Its grid also loses a row when ds is refilled while it offers a new row.
+        DataGridView1.RowTemplate.Height = 30
+        DataGridView1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
+        DataGridView1.AllowUserToAddRows = False
         DataGridView1.DataSource = BindingSource1
         DataGridView1.DataMember = "Tab1"
         Try
@@ -107,8 +113,6 @@ Public Class serch_id
             ds.Clear()
             dataadapter.Fill(ds, "Tab1")
             conn.Close()
-            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
-            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
 
@@ -148,8 +152,6 @@ Public Class serch_id
             dataadapter.SelectCommand.Parameters.AddWithValue("?", "%" & Trim(TextBox2.Text) & "%")
             conn.Open()
             dataadapter.Fill(ds, "Tab1")
-            ' Bound anew, so that Mono's grid shows the rows filled again after ds.Clear.
-            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = ds
             DataGridView1.DataMember = "Tab1"
             conn.Close()

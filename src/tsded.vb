@@ -35,6 +35,8 @@ Public Class tsded
     End Function
     Private Sub sader2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
+        ' Mono does not size rows to their font, and draws no text taller than the row.
+        DataGridView1.RowTemplate.Height = 30
         ' The four-digit year is formatted with the current culture's calendar. It is the
         ' HijriYear value that asd sends to the query, so it must be set before asd runs.
         TextBox10.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")

@@ -56,6 +56,8 @@ Public Class wared2
 
     Private Sub wared2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
+        ' Mono does not size rows to their font, and draws no text taller than the row.
+        DataGridView1.RowTemplate.Height = 30
         ' This must run before the CheckBox2 test, because the binding sets Checked from column h
         ' of Tab2's first row.
         asd()

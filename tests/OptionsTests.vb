@@ -59,17 +59,29 @@ Public Class OptionsTests
                    Ui.AddRecord(3, 3, subject:="تعميم قديم", year:=Ui.Year - 1, idCard:="333")
                    Dim searches As Form() = {MyProject.Forms.serch_subject, MyProject.Forms.serch_id, MyProject.Forms.serch_id2, MyProject.Forms.serchIDnachonalty}
                    Dim typed = {"تعميم", "2", "101", "222"}
+                   ' Each column's heading, width, place and visibility, and the rows the grid shows.
+                   Dim layout = Function(grid As DataGridView) String.Join(";", grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText & "," & c.Width & "," & c.DisplayIndex & "," & c.Visible))
                    For i = 0 To 3
                        searches(i).Show()
                        Dim grid = DirectCast(searches(i).Controls.Find("DataGridView1", True)(0), DataGridView)
+                       Dim loaded = layout(grid)
+                       Assert.Contains("رقم السجل", loaded)
+                       Assert.True(grid.Rows(0).Height >= grid.RowTemplate.Height)
                        Assert.Equal(2, DirectCast(grid.DataSource, DataSet).Tables("Tab1").Rows.Count)
                        searches(i).Controls.Find("TextBox1", True)(0).Text = typed(i)
                        Assert.Equal(1, DirectCast(grid.DataSource, DataSet).Tables("Tab1").Rows.Count)
+                       Assert.Equal(1, grid.Rows.Count)
+                       searches(i).Controls.Find("TextBox1", True)(0).Text = ""
+                       Assert.Equal(2, grid.Rows.Count)
+                       Assert.Equal(loaded, layout(grid))
                    Next
                    Dim total = MyProject.Forms.serch_total
                    total.Show()
+                   Dim totalLoaded = layout(total.DataGridView1)
                    total.TextBox1.Text = "تعميم"
                    Assert.Equal(2, DirectCast(total.DataGridView1.DataSource, DataSet).Tables("Tab1").Rows.Count)
+                   Assert.Equal(2, total.DataGridView1.Rows.Count)
+                   Assert.Equal(totalLoaded, layout(total.DataGridView1))
                    Assert.Empty(ui.Seen)
                End Sub)
     End Sub
