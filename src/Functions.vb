@@ -24,4 +24,16 @@ Module Functions
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Readies a search's grid for Mono, before it is bound. Mono does not size rows to their font,
+    ''' and draws no text taller than the row; set on rows already there, AutoSizeRowsMode shrinks
+    ''' them to the default font. Its grid also loses a row when the search refills the table while
+    ''' it offers a new row.
+    ''' </summary>
+    Public Sub searchgrid(ByVal grid As DataGridView)
+        grid.RowTemplate.Height = 30
+        grid.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
+        grid.AllowUserToAddRows = False
+    End Sub
+
 End Module

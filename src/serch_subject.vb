@@ -43,12 +43,7 @@ Public Class serch_subject
         ' HijriYear.
         TextBox2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy")
 
-        ' Mono does not size rows to their font, and draws no text taller than the row. Set on rows
-        ' already there, AutoSizeRowsMode shrinks them to the default font, so it comes before them.
-        ' Its grid also loses a row when ds is refilled while it offers a new row.
-        DataGridView1.RowTemplate.Height = 30
-        DataGridView1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
-        DataGridView1.AllowUserToAddRows = False
+        Functions.searchgrid(DataGridView1)
         DataGridView1.DataSource = BindingSource1
         DataGridView1.DataMember = "Tab1"
         Try
