@@ -29,6 +29,8 @@ Public Class saderwared3
         ' than hiding it.
         conn.Close()
         MDIParent1.Show()
+        ' Mono enables the other windows again only when a dialog is closed, not disposed.
+        Me.Close()
         Me.Dispose()
     End Sub ' الصفحه الرئيسيه
 
@@ -191,6 +193,8 @@ Public Class saderwared3
                 Refresh()
                 conn.Close()
                 MDIParent1.Show()
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Me.Close()
                 Me.Dispose()
 
             Case Else
@@ -753,7 +757,9 @@ Public Class saderwared3
         ' Image.FromFile throws if the file is missing.
         Dim msg As mesgsaderwared2 = New mesgsaderwared2("موعد طبيب الأسنان", "بخصوص تغيير الطقم الجديد بالطقم القديم", System.Drawing.Image.FromFile("warning3.png"))
 
-        msg.Show()
+        ' Shown once this handler has returned: a mouse click runs it inside the button's
+        ' mouse-down, which Mono goes on with after the notice has disposed the button.
+        BeginInvoke(New MethodInvoker(AddressOf msg.Show))
 
     End Sub
     ''' <summary>

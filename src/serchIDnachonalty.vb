@@ -23,6 +23,8 @@ Public Class serchIDnachonalty
                 ' disposed.
                 conn.Close()
                 MDIParent1.Show()
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Me.Close()
                 Me.Dispose()
             Case Else
         End Select

@@ -25,6 +25,8 @@ Public Class serch_id
                 conn.Close()
                 MDIParent1.Show()
 
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Close()
                 Dispose()
 
             Case Else

@@ -22,6 +22,8 @@ Public Class serch_id2
 
                 conn.Close()
                 MDIParent1.Show()
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Me.Close()
                 Me.Dispose()
 
             Case Else

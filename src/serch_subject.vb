@@ -28,6 +28,8 @@ Public Class serch_subject
                 ' form. The key is then still passed on to the base handler.
                 conn.Close()
                 MDIParent1.Show()
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Close()
                 Dispose()
             Case Else
 

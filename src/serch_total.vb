@@ -19,6 +19,8 @@ Public Class serch_total
                 Refresh()
                 conn.Close()
                 MDIParent1.Show()
+                ' Mono enables the other windows again only when a dialog is closed, not disposed.
+                Close()
                 Dispose()
             Case Else
         End Select

@@ -87,6 +87,20 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub EscapeInEachSearchLeavesTheOtherWindowsUsable()
+        Ui.Run(Sub(ui)
+                   Dim o = Open()
+                   ui.OnDialog = Sub(f) Ui.Key(f, Keys.Escape)
+                   For Each name In {"Button8", "Button9", "Button10", "Button11", "Button18"}
+                       DirectCast(o.Controls.Find(name, True)(0), Button).PerformClick()
+                       Assert.True(o.Enabled, name)
+                       Assert.True(MyProject.Forms.MDIParent1.Enabled, name)
+                   Next
+                   Assert.Equal(5, ui.Seen.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SearchOverAllYearsShowsAtMostAHundred()
         Ui.Run(Sub(ui)
                    For i = 1 To 101

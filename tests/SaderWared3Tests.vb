@@ -54,6 +54,35 @@ Public Class SaderWared3Tests
     End Sub
 
     <Fact>
+    Public Sub LeavingTheWindowReopenedAfterAnEditLeavesTheMainWindowUsable()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1)
+                   Dim edit = Function(subject As String) As saderwared3
+                                  Dim s = Open()
+                                  Ui.Key(s, Keys.F2)
+                                  s.TextBox13.Text = "1"
+                                  Ui.Key(s, Keys.F2)
+                                  s.TextBox4.Text = subject
+                                  Return s
+                              End Function
+                   ' Saved by keyboard, left with Escape.
+                   ui.OnDialog = Sub(f) Ui.Key(f, Keys.Escape)
+                   Ui.Raise(edit("بلوحة المفاتيح").Button3, "OnEnter", EventArgs.Empty)
+                   Ui.Pump(100)
+                   Assert.True(MyProject.Forms.MDIParent1.Enabled)
+                   ' Saved by a mouse click, left with the exit button.
+                   ui.OnDialog = Sub(f) DirectCast(f, saderwared3).Button2.PerformClick()
+                   Dim button = edit("بالفأرة").Button3
+                   button.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
+                       button, New Object() {Message.Create(button.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+                   Ui.Pump(100)
+                   Assert.True(MyProject.Forms.MDIParent1.Enabled)
+                   Assert.Equal("بالفأرة", Ui.Sql("select asd4 from Tab1 where ID = 1"))
+                   Assert.Equal(2, ui.Seen.Where(Function(seen) seen.EndsWith("| saderwared3")).Count())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnEditedRecordIsSavedWithButton3AndItsLabelPrinted()
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1, subject:="قديم")
@@ -64,6 +93,7 @@ Public Class SaderWared3Tests
                    Ui.Key(s, Keys.F2)
                    s.TextBox4.Text = "جديد"
                    Ui.Raise(s.Button3, "OnEnter", EventArgs.Empty)
+                   Ui.Pump(100)
                    Assert.True(ui.Saw("تمت عملية حفظ قاعدة البيانات بنجاح"))
                    Assert.Equal("جديد", Ui.Sql("select asd4 from Tab1 where ID = 1"))
                    Assert.Equal("وارد/ صادر", Ui.Sql("select asd13 from Tab1 where ID = 1"))
