@@ -4,6 +4,9 @@
 ''' </summary>
 Public Class warededite2
     Protected RecordType As String = "وارد"
+    ''' <summary>The heading of each of Tab1's columns, in its order; a column with none stays hidden.</summary>
+    Protected Headers() As String = {"تاريخ الورود", "جهة المعاملة", "تاريخ المعاملة", "رقم المعاملة", "المرفقات", "موضوع المعاملة", "ملاحظات",
+        "", "", "", "", "", "ملف الحفظ", "", "نوعها", "", "", "", "", "", "رقم السجل", "", "رقم الأحوال"}
     Dim DataSet1 As New DataSet
     Dim DataAdapter1 As OleDb.OleDbDataAdapter
     Dim BindingSource1 As BindingSource
@@ -12,22 +15,21 @@ Public Class warededite2
         ' Load runs at each opening of the dialog, so the rows are read anew.
         conn.Close()
         DataSet1 = New DataSet
-        Dim cmd As New OleDb.OleDbCommand("select * from Tab1 where HijriYear = ? and asd13 = ? order by ID", conn)
+        ' A record that has both parts ("وارد/صادر") is listed in both windows.
+        Dim cmd As New OleDb.OleDbCommand("select * from Tab1 where HijriYear = ? and asd13 like ? order by ID", conn)
         cmd.Parameters.AddWithValue("@HijriYear", New Globalization.HijriCalendar().GetYear(Date.Now))
-        cmd.Parameters.AddWithValue("@asd13", RecordType)
+        cmd.Parameters.AddWithValue("@asd13", "%" & RecordType & "%")
         DataAdapter1 = New OleDb.OleDbDataAdapter(cmd)
         Dim builder As New OleDb.OleDbCommandBuilder(DataAdapter1)
         DataAdapter1.Fill(DataSet1, "Tab1")
         BindingSource1 = New BindingSource(DataSet1, "Tab1")
         DataGridView1.DataSource = BindingSource1
-        ' The columns follow Tab1's order; the ones no window fills stay hidden.
-        Dim headers() As String = {"تاريخ الورود", "جهة المعاملة", "تاريخ المعاملة", "رقم المعاملة", "المرفقات", "موضوع المعاملة", "ملاحظات",
-            "", "", "", "", "", "ملف الحفظ", "", "نوعها", "", "", "", "", "", "رقم السجل", "", "رقم الأحوال"}
-        For i As Integer = 0 To headers.Length - 1
-            DataGridView1.Columns(i).HeaderText = headers(i)
-            DataGridView1.Columns(i).Visible = headers(i) <> ""
+        For i As Integer = 0 To Headers.Length - 1
+            DataGridView1.Columns(i).HeaderText = Headers(i)
+            DataGridView1.Columns(i).Visible = Headers(i) <> ""
         Next
         DataGridView1.Columns(20).DisplayIndex = 0
+        TextBox1.Clear()
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged

@@ -162,6 +162,70 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub ANumberNoRecordHasListsNothingAndSavingAddsNothing()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1)
+                   Dim w = MyProject.Forms.warededite2
+                   w.Show()
+                   w.TextBox1.Text = "9"
+                   w.TextBox1.Text = "99"
+                   Ui.Pump(100)
+                   Assert.Equal(0, w.DataGridView1.Rows.Count)
+                   w.Button1.PerformClick()
+                   Assert.Equal(1L, Ui.Sql("select count(*) from Tab1"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Saderedit2ShowsAndSavesTheOutgoingFields()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1, type:="صادر")
+                   Dim s = MyProject.Forms.saderedit2
+                   s.Show()
+                   Dim columns = s.DataGridView1.Columns
+                   Assert.Equal({"جهة الآرسال", "تاريخ الإرسال", "ملاحظات"}, {columns("asd8"), columns("asd9"), columns("asd7")}.Where(Function(c) c.Visible).Select(Function(c) c.HeaderText))
+                   Assert.False(columns("Name").Visible Or columns("Phone").Visible Or columns("asd1").Visible)
+                   Dim row = s.DataGridView1.Rows(0)
+                   row.Cells("asd8").Value = "وزارة المالية"
+                   row.Cells("asd9").Value = "1447/08/01"
+                   row.Cells("asd7").Value = "عاجل"
+                   s.Button1.PerformClick()
+                   Assert.Equal("وزارة المالية|1447/08/01|عاجل", Ui.Sql("select asd8 || '|' || asd9 || '|' || asd7 from Tab1 where ID = 1"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ARecordWithBothPartsIsListedInBothEditWindows()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1, type:="وارد/ صادر")
+                   Ui.AddRecord(2, 2, type:="وارد/صادر")
+                   For Each window As warededite2 In {MyProject.Forms.warededite2, MyProject.Forms.saderedit2}
+                       window.Show()
+                       Assert.Equal(2, window.DataGridView1.Rows.Count)
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Warededite2OpensAgainWithAnEmptySearchBox()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1)
+                   Ui.AddRecord(2, 2)
+                   Dim shown As New List(Of String)
+                   ui.OnDialog = Sub(f)
+                                     Dim w = DirectCast(f, warededite2)
+                                     shown.Add(w.TextBox1.Text & "|" & w.DataGridView1.Rows.Count)
+                                     w.TextBox1.Text = "2"
+                                 End Sub
+                   MyProject.Forms.MDIParent1.Show()
+                   MyProject.Forms.MDIParent1.Button5.PerformClick()
+                   MyProject.Forms.Options.Button12.PerformClick()
+                   MyProject.Forms.Options.Button12.PerformClick()
+                   Assert.Equal({"|2", "|2"}, shown)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReportWindowsShowAndPrintTheMatchingRecords()
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1, arrival:="1447/02/01", folder:="5")
