@@ -6,9 +6,9 @@ Module Functions
 
     Public Sub datagradiviewwared2()
         Try
-            ' With fewer than two rows this index is negative and throws, so the catch also skips
-            ' every column reorder below.
-            wared2.DataGridView1.FirstDisplayedScrollingRowIndex = wared2.DataGridView1.RowCount - 2
+            ' With fewer than two rows this index would be negative, so the grid is not scrolled
+            ' then, and the columns are still reordered below.
+            If wared2.DataGridView1.RowCount > 1 Then wared2.DataGridView1.FirstDisplayedScrollingRowIndex = wared2.DataGridView1.RowCount - 2
             ' Needs at least 22 columns; a failure partway keeps only the positions already set.
             wared2.DataGridView1.Columns.Item(20).DisplayIndex = 0
             wared2.DataGridView1.Columns.Item(3).DisplayIndex = 1

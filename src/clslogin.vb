@@ -121,11 +121,10 @@ Public Class clslogin
         cm.Parameters.AddWithValue("@fpass", en(ps, "mykey"))
         cm.Parameters.AddWithValue("@fuser", un)
         If conn.State = ConnectionState.Closed Then conn.Open()
-        ' Any exception from the update gives False. An exception while opening the connection
-        ' above is outside the Try and reaches the caller.
+        ' False when no row has this user name, or on any exception from the update. An exception
+        ' while opening the connection above is outside the Try and reaches the caller.
         Try
-            cm.ExecuteNonQuery()
-            Return True
+            Return cm.ExecuteNonQuery() > 0
         Catch ex As Exception
             Return False
         End Try

@@ -132,7 +132,8 @@ Public Class sader2
             '-------------------------------
             ToolStripLabel6.Text = MDIParent1.TextBox8.Text
             '----------------------------------
-            TextBox11.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            ' The Hijri year, as Button4 stores it, whatever the culture's calendar.
+            TextBox11.Text = New System.Globalization.HijriCalendar().GetYear(Now())
 
             add()
             ReadDatabase2()
@@ -576,7 +577,7 @@ Public Class sader2
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"
 
-        Dim postData As String = "mobile=" & username & "&password=" & password
+        Dim postData As String = "mobile=" & Uri.EscapeDataString(username) & "&password=" & Uri.EscapeDataString(password)
 
         ' ContentLength counts characters. It equals the bytes written only while every character
         ' of postData is ASCII, since the writer encodes ASCII.
@@ -631,8 +632,8 @@ Public Class sader2
         request.ContentType = "application/x-www-form-urlencoded"
 
         ' The message goes out as hex digits, so "&" or "=" typed in it cannot split the form
-        ' fields. User name, password, sender and numbers are sent as typed.
-        Dim postData As String = "mobile=" & username & "&password=" & password & "&numbers=" & numbers & "&sender=" & sender & "&msg=" & msg & "&applicationType=71"
+        ' fields. User name, password, sender and numbers are escaped, so they arrive as typed.
+        Dim postData As String = "mobile=" & Uri.EscapeDataString(username) & "&password=" & Uri.EscapeDataString(password) & "&numbers=" & Uri.EscapeDataString(numbers) & "&sender=" & Uri.EscapeDataString(sender) & "&msg=" & msg & "&applicationType=71"
 
         request.ContentLength = postData.Length
 
@@ -706,7 +707,11 @@ Public Class sader2
     End Sub
 
     Private Sub TButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TButton1.Click
-        GetBalance(TxtUserName.Text, TxtPassword.Text)
+        Try
+            GetBalance(TxtUserName.Text, TxtPassword.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -783,7 +788,7 @@ Public Class sader2
                 ReadDatabase2()
             End If
         Catch ex As Exception
-
+            conn.Close()
             MsgBox("لم تتم الإظافة فضلن أعد من جديد")
             Button2.Enabled = True
             Button4.Enabled = True

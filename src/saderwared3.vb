@@ -265,9 +265,8 @@ Public Class saderwared3
 
                 TextBox13.Enabled = False
                 Call textboxx()
-                ' DateAdd with zero days is simply today. "yyyy" is formatted with the current
-                ' culture's calendar.
-                TextBox11.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+                ' The Hijri year, as Button4 stores it, whatever the culture's calendar.
+                TextBox11.Text = (New HijriCalendar).GetYear(Now())
 
                 Call ReadDatabase2()
 
@@ -368,18 +367,18 @@ Public Class saderwared3
         End If
     End Sub
     Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
-        ' Overwrites the field with today's date every time it gains focus. In a custom format "/"
-        ' is replaced by the current culture's date separator. The year, month and day come from
-        ' that culture's calendar.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        ' Fills an empty field with today's date when it gains focus, so a found record keeps its
+        ' dates. In a custom format "/" is replaced by the current culture's date separator. The
+        ' year, month and day come from that culture's calendar.
+        If TextBox2.Text = "" Then TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
     Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
-        TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        If TextBox5.Text = "" Then TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
     Private Sub TextBox16_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
-        TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        If TextBox16.Text = "" Then TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
     Public Sub textboxx()
@@ -790,7 +789,8 @@ Public Class saderwared3
             CurrentYear = (New HijriCalendar).GetYear(Now())
             id = Me.GetMaxHijriID(CurrentYear)
 
-            If id <> -1 Then
+            ' Without a transaction number nothing is saved; the check below says so.
+            If id <> -1 And TextBox1.Text <> "" Then
                 conn.Open()
                 Using command As New OleDb.OleDbCommand(" INSERT INTO [Tab1] ([ID], [asd2], [Name], [Phone], [asd1], [asd3], [asd4], [asd5], [asd7], [asd8], [asd9], [asd10], [asd11], [asd13], [asd16], [asd17], [HijriYear], [HijriID], [asd18]) VALUES (@ID, @asd2, @Name, @Phone, @asd1, @asd3, @asd4, @asd5, @asd7, @asd8, @asd9, @asd10, @asd11, @asd13, @asd16, @asd17, @HijriYear, @HijriID, @asd18) ", conn)
 
@@ -836,11 +836,8 @@ Public Class saderwared3
 
                     If CheckBox3.Checked = True Then
 
-                        ' The SMS quotes a number one above the value in ToolStripLabel8, which
-                        ' asd3 fills from column 20 of the last grid row. Example: label "57"
-                        ' gives "58". CDbl throws on empty or non-numeric label text, and the
-                        ' Catch below reports that no message was sent.
-                        TextBox29.Text = CDbl(ToolStripLabel8.Text) + 1
+                        ' The SMS quotes the HijriID just inserted.
+                        TextBox29.Text = id + 1
                         messagesss = SendMessage(TxtUserName.Text, TxtPassword.Text, _
                                ConvertToUnicode(TextBox16.Text & "-" & TextBox17.Text & "-برقم-" & TextBox29.Text), _
                                TxtSender.Text, TextBox27.Text)
@@ -858,7 +855,7 @@ Public Class saderwared3
             MsgBox("لم تتم الإظافة فضلن أعد من جديد")
         End Try
 
-        ' This check runs after the insert attempt, whatever its outcome.
+        ' This check runs after the insert attempt, which an empty number skipped.
         If TextBox1.Text = "" Then
             MsgBox("يجب تعبئة ملف الحفظ")
         Else
@@ -921,7 +918,11 @@ Public Class saderwared3
         End If
     End Sub
     Private Sub ToolStripLabel12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripLabel12.Click
-        GetBalance(TxtUserName.Text, TxtPassword.Text)
+        Try
+            GetBalance(TxtUserName.Text, TxtPassword.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
     Private Sub asd10()
         Dim msgRes As String
@@ -982,9 +983,8 @@ Public Class saderwared3
 
         myHttpWebRequest.ContentType = "application/x-www-form-urlencoded"
 
-        ' Values are joined into the body without URL encoding, so a username or password must not
-        ' contain & or =.
-        Dim myWriteBuffer As String = "mobile=" & username & "&password=" & password
+        ' Values are escaped, so a username or password may contain & or =.
+        Dim myWriteBuffer As String = "mobile=" & Uri.EscapeDataString(username) & "&password=" & Uri.EscapeDataString(password)
 
         ' ContentLength is the character count. It equals the byte count only because the writer
         ' below uses ASCII, one byte per character. A non-ASCII character would be sent as '?',
@@ -1039,10 +1039,10 @@ CType(HttpWebRequest.Create(url), HttpWebRequest)
         myHttpWebRequest.Method = "POST"
         myHttpWebRequest.ContentType = _
 "application/x-www-form-urlencoded"
-        Dim myWriteBuffer As String = "mobile=" & username & _
-           "&password=" & password & _
-           "&numbers=" & numbers & _
-           "&sender=" & sender & _
+        Dim myWriteBuffer As String = "mobile=" & Uri.EscapeDataString(username) & _
+           "&password=" & Uri.EscapeDataString(password) & _
+           "&numbers=" & Uri.EscapeDataString(numbers) & _
+           "&sender=" & Uri.EscapeDataString(sender) & _
            "&msg=" & msg & _
            "&applicationType=71"
         myHttpWebRequest.ContentLength = _
@@ -1140,7 +1140,11 @@ responseReader.ReadToEnd()
 
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Call asd10()
+        Try
+            Call asd10()
+        Catch ex As Exception
+            MsgBox("لم ترسل الرسائل")
+        End Try
     End Sub
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         ' Timer3 is enabled at design time and polls CheckBox3 every tick (100 ms by default),

@@ -35,9 +35,9 @@ Public Class serchIDnachonalty
     Private Sub serchIDnachonalty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
 
-        ' DateAdd with zero days leaves today's date unchanged; "yyyy" gives its four-digit year,
-        ' which the query then matches anywhere inside HijriYear.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+        ' The Hijri year, as the entry windows store it, which the query then matches anywhere
+        ' inside HijriYear.
+        TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
 
         Functions.searchgrid(DataGridView1)
         DataGridView1.DataSource = BindingSource1
@@ -126,13 +126,14 @@ Public Class serchIDnachonalty
 
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Try
-            TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
 
             ' Clears the earlier results on each keystroke; an empty search box gives "%%", which
             ' lists the whole year again.
@@ -148,6 +149,7 @@ Public Class serchIDnachonalty
             conn.Close()
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "البحث بالعربي", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

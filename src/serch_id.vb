@@ -40,9 +40,8 @@ Public Class serch_id
     Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
 
-        ' The year text follows the current culture's calendar, and HijriYear is matched against
-        ' it.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, DateTime.Now.Date()).ToString("yyyy")
+        ' The Hijri year, as the entry windows store it, and HijriYear is matched against it.
+        TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
 
 
         Functions.searchgrid(DataGridView1)
@@ -126,6 +125,7 @@ Public Class serch_id
 
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -134,7 +134,7 @@ Public Class serch_id
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Try
-            TextBox2.Text = DateAdd(DateInterval.Day, 0, DateTime.Now.Date()).ToString("yyyy")
+            TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
 
 
             ' Cleared before each refill so every keystroke replaces the rows instead of adding to
@@ -153,24 +153,27 @@ Public Class serch_id
             DataGridView1.DataMember = "Tab1"
             conn.Close()
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "البحث بالعربي", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
 
-    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
         Try
-            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(0).Value
-            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(1).Value
-            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(2).Value
-            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(3).Value
-            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(4).Value
-            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(5).Value
-            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(6).Value
-            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(17).Value
+            ' Cells follow the select list, where 0 is ID and 12 is asd11. The grid lists only the
+            ' year in TextBox2.
+            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(1).Value
+            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(2).Value
+            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(3).Value
+            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(4).Value
+            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(5).Value
+            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(6).Value
+            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(7).Value
+            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(12).Value
 
-            BookInfo.TextBox8.Text = DataGridView1.CurrentRow.Cells(19).Value
+            BookInfo.TextBox8.Text = TextBox2.Text
 
 
             Dim k = New BookInfo

@@ -33,10 +33,8 @@ Public Class serch_id2
     End Function
     Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MaximizeBox = False
-        ' DateAdd with zero days leaves today's date unchanged. The "yyyy" format follows the
-        ' current culture's calendar, so this year string matches HijriYear only when that
-        ' calendar agrees with the stored values.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+        ' The Hijri year, as the entry windows store it, whatever the culture's calendar.
+        TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
         Functions.searchgrid(DataGridView1)
         DataGridView1.DataSource = BindingSource1
         DataGridView1.DataMember = "Tab1"
@@ -125,13 +123,14 @@ Public Class serch_id2
             DataGridView1.DefaultCellStyle.Font = New Font("Arial", 12, GraphicsUnit.Point)
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Try
-            TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
             ' Each keystroke replaces the rows instead of appending to them.
             ds.Clear()
             Dim com As New OleDbDataAdapter("select ID,Name,Phone,asd1,asd2,asd3,asd4,asd5,asd8,asd9,asd10,asd7,asd11,HijriID from Tab1 where asd2 like ? and HijriYear like ? order by id", conn)
@@ -146,23 +145,26 @@ Public Class serch_id2
             conn.Close()
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "البحث بالعربي", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
 
-    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         Try
-            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(0).Value
-            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(1).Value
-            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(2).Value
-            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(3).Value
-            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(4).Value
-            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(5).Value
-            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(6).Value
+            ' Cells follow the select list, where 0 is ID and 12 is asd11. The grid lists only the
+            ' year in TextBox2.
+            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(1).Value
+            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(2).Value
+            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(3).Value
+            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(4).Value
+            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(5).Value
+            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(6).Value
+            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(7).Value
 
-            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(17).Value
-            BookInfo.TextBox8.Text = DataGridView1.CurrentRow.Cells(19).Value
+            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(12).Value
+            BookInfo.TextBox8.Text = TextBox2.Text
 
 
             Dim u As New BookInfo

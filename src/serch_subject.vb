@@ -40,10 +40,9 @@ Public Class serch_subject
     End Function
     Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MaximizeBox = False
-        ' Adding zero days leaves today's date, and "yyyy" formats its year with the current
-        ' culture's calendar. The result, e.g. "1445", becomes the pattern '%1445%' against
-        ' HijriYear.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy")
+        ' The Hijri year, as the entry windows store it, e.g. "1445", becomes the pattern
+        ' '%1445%' against HijriYear.
+        TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
 
         Functions.searchgrid(DataGridView1)
         DataGridView1.DataSource = BindingSource1
@@ -117,13 +116,14 @@ Public Class serch_subject
 
             DataGridView1.DefaultCellStyle.Font = New Font("Arial", 12, GraphicsUnit.Point)
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Try
-            TextBox2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy")
+            TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)
             ' Fill adds to the existing table, so it is emptied first and the grid then holds only
             ' the new matches.
             ds.Clear()
@@ -140,21 +140,24 @@ Public Class serch_subject
             DataGridView1.DataMember = "Tab1"
             conn.Close()
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "البحث بالعربي", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
-    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         Try
-            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(0).Value
-            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(1).Value
-            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(2).Value
-            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(3).Value
-            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(4).Value
-            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(5).Value
-            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(6).Value
-            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(17).Value
-            BookInfo.TextBox8.Text = DataGridView1.CurrentRow.Cells(19).Value
+            ' Cells follow the select list, where 0 is ID and 12 is asd11. The grid lists only the
+            ' year in TextBox2.
+            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(1).Value
+            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(2).Value
+            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(3).Value
+            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(4).Value
+            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(5).Value
+            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(6).Value
+            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(7).Value
+            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(12).Value
+            BookInfo.TextBox8.Text = TextBox2.Text
             Dim BookInfo1 As New BookInfo
             BookInfo.MdiParent = Me.MdiParent
             BookInfo.Show()

@@ -103,6 +103,7 @@ Public Class serch_total
             DataGridView1.Columns(11).Visible = False
             DataGridView1.DefaultCellStyle.Font = New Font("Arial", 12, GraphicsUnit.Point)
         Catch ex As Exception
+            conn.Close()
 
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -128,6 +129,7 @@ Public Class serch_total
             conn.Close()
 
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.Message, "البحث بالعربي", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try

@@ -195,8 +195,9 @@ Public Class tsded
 
                 BindingSource1.Filter = "HijriID='" & TextBox12.Text.Trim & "'"
                 ' TextBox11 is bound to asd17 of the matched row. The query loads only asd17 = 0,
-                ' so 1 here means the row was settled earlier in this session.
-                If TextBox11.Text = 1 Then         'Tsded
+                ' so 1 here means the row was settled earlier in this session. It is empty when
+                ' no row is loaded, so it is compared as text.
+                If TextBox11.Text = "1" Then         'Tsded
                     MsgBox("مسددة", MsgBoxStyle.Exclamation, "التسديد")
                 End If
 

@@ -407,7 +407,8 @@ Public Class wared2
             ' + 1 together number records within the year.
             Dim hijriYear As Integer = New HijriCalendar().GetYear(Date.Now)
             Dim HijriID As Integer = GetMaxHijriID(hijriYear)
-            If HijriID <> -1 Then
+            ' Without a transaction number nothing is saved; the check below says so.
+            If HijriID <> -1 And TextBox1.Text <> "" Then
                 conn.Open()
                 ' OLE DB binds parameters by position, not by name, so each value lands in the
                 ' column at the same position in this list as the order in which AddWithValue is
@@ -447,6 +448,7 @@ Public Class wared2
             End If
 
         Catch ex As Exception
+            conn.Close()
             MsgBox("لم تتم الإظافة فضلن أعد من جديد")
         End Try
 

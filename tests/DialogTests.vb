@@ -27,6 +27,18 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub TsdedWithNothingToSettleSaysANumberIsNotFound()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1, settled:=1)
+                   MyProject.Forms.MDIParent1.Show()
+                   MyProject.Forms.MDIParent1.Button4.PerformClick()
+                   MyProject.Forms.tsded.TextBox12.Text = "1"
+                   MyProject.Forms.tsded.Button2.PerformClick()
+                   Assert.True(ui.Saw("لم يتم العثور على شيء"), String.Join(";", ui.Seen))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Form1ShowsTheNumberingOfAYear()
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 4)

@@ -47,6 +47,8 @@ Public Class EntryTests
                    Dim w = OpenWared2()
                    FillAndSave(w, "")
                    Assert.True(ui.Saw("يجب تعبئة رقم  المعاملة"))
+                   Assert.Equal(1L, Ui.Sql("select count(*) from Tab1"))
+                   FillAndSave(w, "555")
                    Assert.Equal(1L, Ui.Sql("select HijriID from Tab1 where ID = 2"))
                End Sub)
     End Sub
@@ -139,6 +141,28 @@ Public Class EntryTests
                    Assert.Contains("Text9: 4", printed)
                    Assert.Contains("Text5: *4*", printed)
                    Assert.Contains("Text1: صادر", printed)
+                   ' A record deleted elsewhere makes the next ID taken: the save fails and the window goes on.
+                   Ui.Sql("delete from Tab1 where ID = 1")
+                   s.Dispose()
+                   MyProject.Forms.sader2.Show()
+                   MyProject.Forms.sader2.Button4.PerformClick()
+                   Assert.True(ui.Saw("لم تتم الإظافة فضلن أعد من جديد"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnderAGregorianCultureTheWindowsListThisHijriYear()
+        Ui.Run(Sub(ui)
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Ui.AddRecord(1, 1)
+                   MyProject.Forms.MDIParent1.Show()
+                   MyProject.Forms.MDIParent1.Button2.PerformClick()
+                   Assert.Equal(1, MyProject.Forms.sader2.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                   MyProject.Forms.MDIParent1.Show()
+                   MyProject.Forms.MDIParent1.Button3.PerformClick()
+                   Assert.Equal("1", MyProject.Forms.saderwared3.ToolStripLabel3.Text)
+                   MyProject.Forms.serch_id.Show()
+                   Assert.Equal(1, DirectCast(MyProject.Forms.serch_id.DataGridView1.DataSource, DataSet).Tables("Tab1").Rows.Count)
                End Sub)
     End Sub
 End Class

@@ -59,6 +59,7 @@ Public Class OptionsTests
                    Ui.AddRecord(3, 3, subject:="تعميم قديم", year:=Ui.Year - 1, idCard:="333")
                    Dim searches As Form() = {MyProject.Forms.serch_subject, MyProject.Forms.serch_id, MyProject.Forms.serch_id2, MyProject.Forms.serchIDnachonalty}
                    Dim typed = {"تعميم", "2", "101", "222"}
+                   Dim details = {"تعميم", "خطاب", "تعميم"}
                    ' Each column's heading, width, place and visibility, and the rows the grid shows.
                    Dim layout = Function(grid As DataGridView) String.Join(";", grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText & "," & c.Width & "," & c.DisplayIndex & "," & c.Visible))
                    For i = 0 To 3
@@ -71,6 +72,12 @@ Public Class OptionsTests
                        searches(i).Controls.Find("TextBox1", True)(0).Text = typed(i)
                        Assert.Equal(1, DirectCast(grid.DataSource, DataSet).Tables("Tab1").Rows.Count)
                        Assert.Equal(1, grid.Rows.Count)
+                       If i < 3 Then
+                           Ui.Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(6, 0))
+                           Dim b = MyProject.Forms.BookInfo
+                           Assert.Equal("1447/01/01|" & details(i) & "|" & Ui.Year & "|7", String.Join("|", b.TextBox1.Text, b.TextBox6.Text, b.TextBox8.Text, b.TextBox9.Text))
+                           b.Close()
+                       End If
                        searches(i).Controls.Find("TextBox1", True)(0).Text = ""
                        Assert.Equal(2, grid.Rows.Count)
                        Assert.Equal(loaded, layout(grid))

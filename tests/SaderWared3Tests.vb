@@ -12,6 +12,12 @@ Public Class SaderWared3Tests
                    Ui.AddRecord(1, 5)
                    Dim s = Open()
                    Ui.Key(s, Keys.F1)
+                   Ui.Raise(s.Button4, "OnEnter", EventArgs.Empty)
+                   Assert.True(ui.Saw("يجب تعبئة ملف الحفظ"))
+                   Assert.Equal(1L, Ui.Sql("select count(*) from Tab1"))
+                   Ui.Key(s, Keys.Escape)
+                   s = Open()
+                   Ui.Key(s, Keys.F1)
                    s.TextBox1.Text = "777"
                    s.TextBox3.Text = "البلدية"
                    s.TextBox5.Text = "1447/06/01"
@@ -37,6 +43,8 @@ Public Class SaderWared3Tests
                    s.TextBox13.Text = "2"
                    Ui.Key(s, Keys.F2)
                    Assert.Equal("ثاني", s.TextBox4.Text)
+                   Ui.Raise(s.TextBox5, "OnEnter", EventArgs.Empty)
+                   Assert.Equal("1447/01/01", s.TextBox5.Text)
                    Ui.Key(s, Keys.F3)
                    s.TextBox25.Text = "1010"
                    Ui.Key(s, Keys.F3)

@@ -1,7 +1,7 @@
 ''' <summary>SMS notices and balance against the gateway stand-in, started on this machine.</summary>
 Public Class SmsTests
     ''' <summary>
-    ''' Runs the body with the gateway started for one account (0500000000, password pw, balance 10)
+    ''' Runs the body with the gateway started for one account (0500000000, password p&amp;w+1, balance 10, sender الديوان)
     ''' and the program pointed at it; the gateway is stopped afterwards.
     ''' </summary>
     Private Shared Sub WithGateway(ByVal body As Action(Of Diagnostics.Process))
@@ -9,15 +9,15 @@ Public Class SmsTests
         probe.Start()
         Dim port = DirectCast(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
-        Dim gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", "SmsGateway.exe " & port & " 0500000000:pw:10") With {
+        Dim gateway = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", "SmsGateway.exe " & port & " 0500000000:p&w+1:10") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
         gateway.StandardOutput.ReadLine()
         MySettings.Default("SmsGateway") = "http://127.0.0.1:" & port & "/api/"
-        Ui.Sql("update Tab2 set g = 1, m = '0500000000', p = ?, n = 'OFFICE'", "pw")
+        Ui.Sql("update Tab2 set g = 1, m = '0500000000', p = ?, n = ?", "p&w+1", "الديوان")
         Try
             body(gateway)
         Finally
-            gateway.Kill()
+            If Not gateway.HasExited Then gateway.Kill()
             gateway.Dispose()
         End Try
     End Sub
@@ -101,13 +101,16 @@ Public Class SmsTests
                                s.txtNumbers.Text = "0551111111,0552222222"
                                s.Button4.PerformClick()
                                Assert.True(ui.Saw("تم ارسال الرسالة"))
-                               Assert.Equal({"to 0551111111 from OFFICE: 1447/05/03-وزارة-برقم-1", "to 0552222222 from OFFICE: 1447/05/03-وزارة-برقم-1"}, Delivered(gateway, 2))
+                               Assert.Equal({"to 0551111111 from الديوان: 1447/05/03-وزارة-برقم-1", "to 0552222222 from الديوان: 1447/05/03-وزارة-برقم-1"}, Delivered(gateway, 2))
                                s.TextBox16.Text = "1447/05/04"
                                s.TextBox17.Text = "هيئة"
                                s.txtNumbers.Text = "0553333333"
                                Ui.Pump()
                                s.Button1.PerformClick()
-                               Assert.Equal({"to 0553333333 from OFFICE: 1447/05/04-هيئة-برقم-2"}, Delivered(gateway, 1))
+                               Assert.Equal({"to 0553333333 from الديوان: 1447/05/04-هيئة-برقم-2"}, Delivered(gateway, 1))
+                               s.TButton1.PerformClick()
+                               Assert.Equal("7", s.ToolStripLabel13.Text)
+                               gateway.Kill() : gateway.WaitForExit()
                                s.TButton1.PerformClick()
                                Assert.Equal("7", s.ToolStripLabel13.Text)
                                End Sub)
@@ -130,17 +133,21 @@ Public Class SmsTests
                                Ui.Pump()
                                s.Controls.Find("TextBox27", True)(0).Text = "0551111111"
                                Ui.Raise(s.Button4, "OnEnter", EventArgs.Empty)
-                               Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
+                               Assert.Equal({"to 0551111111 from الديوان: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
                                s.Button5.PerformClick()
-                               Assert.Equal({"to 0551111111 from OFFICE: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
+                               Assert.Equal({"to 0551111111 from الديوان: 1447/06/01-البلدية-برقم-5"}, Delivered(gateway, 1))
                                Ui.Key(s, Keys.F2)
                                s.TextBox13.Text = "4"
                                Ui.Key(s, Keys.F2)
                                s.Controls.Find("txtNumbers", True)(0).Text = "0552222222"
                                s.Button1.PerformClick()
-                               Assert.Equal({"to 0552222222 from OFFICE: --برقم-4"}, Delivered(gateway, 1))
+                               Assert.Equal({"to 0552222222 from الديوان: --برقم-4"}, Delivered(gateway, 1))
                                s.ToolStripLabel12.PerformClick()
                                Assert.Equal("7", s.ToolStripLabel13.Text)
+                               gateway.Kill() : gateway.WaitForExit()
+                               s.ToolStripLabel12.PerformClick()
+                               s.Button1.PerformClick()
+                               Assert.True(ui.Saw("لم ترسل الرسائل"))
                                End Sub)
                End Sub)
     End Sub
@@ -159,7 +166,7 @@ Public Class SmsTests
                                s.Button1.PerformClick()
                                Assert.True(ui.Saw("هناك خطأ في كلمة المرور"), String.Join(";", ui.Seen))
                                s.Dispose()
-                               Ui.Sql("update Tab2 set p = 'pw', n = ''")
+                               Ui.Sql("update Tab2 set p = 'p&w+1', n = ''")
                                MyProject.Forms.sader2.Show()
                                s = MyProject.Forms.sader2
                                s.CheckBox3.Checked = True
