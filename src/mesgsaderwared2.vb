@@ -20,9 +20,9 @@ Public Class mesgsaderwared2
             Button1.Visible = False
             ' Adding zero days leaves today's date, formatted as yyyy/MM/dd for the label.
             TextBox1.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date()).ToString("yyyy/MM/dd")
-            sss()
+            BindRecordNumber()
             SlideIn()
-            print5()
+            PrintLabel()
             ' With the checkbox set, the label prints before the wait. Otherwise Button1 stays
             ' visible and can be pressed during the wait.
             Wait(SlideWait)
@@ -31,7 +31,7 @@ Public Class mesgsaderwared2
         Else
             Button1.Visible = True
             TextBox1.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date()).ToString("yyyy/MM/dd")
-            sss()
+            BindRecordNumber()
             SlideIn()
             Wait(SlideWait)
             SlideOut()
@@ -124,7 +124,7 @@ Public Class mesgsaderwared2
     End Sub
 
 
-    Sub sss()
+    Sub BindRecordNumber()
 
         Dim s As String = "SELECT HijriID FROM Tab1 order by id"
         Dim command As New OleDbCommand(s, conn)
@@ -173,7 +173,7 @@ Public Class mesgsaderwared2
     End Sub
 
 
-    Sub print5()
+    Sub PrintLabel()
         Try
             Dim cod As New code
 

@@ -75,9 +75,9 @@ Public Class sader2
     Private Sub sader2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
 
-        ' asd binds CheckBox4 and CheckBox5 to the Tab2 settings row, so it must run before the
-        ' visibility checks below read them.
-        asd()
+        ' LoadSettings binds CheckBox4 and CheckBox5 to the Tab2 settings row, so it must run
+        ' before the visibility checks below read them.
+        LoadSettings()
         If CheckBox5.Checked = True Then
             Label16.Visible = True
             TextBox25.Visible = True
@@ -107,7 +107,7 @@ Public Class sader2
         End If
 
         ID_NOsader()
-        asd2()
+        LoadRecords()
         Close_conn()
     End Sub
     ''' <summary>
@@ -126,16 +126,16 @@ Public Class sader2
         TextBox23.Text = CType(TextBox10.Text, Double) + 1
         conn.Close()
     End Sub
-    Public Sub asd2()
+    Public Sub LoadRecords()
         Try
-            textboxx()
+            StyleFields()
             '-------------------------------
             ToolStripLabel6.Text = MDIParent1.TextBox8.Text
             '----------------------------------
             ' The Hijri year, as Button4 stores it, whatever the culture's calendar.
             TextBox11.Text = New System.Globalization.HijriCalendar().GetYear(Now())
 
-            add()
+            ClearFields()
             ReadDatabase2()
             ' These indexes follow the column order of Tab1, because ReadDatabase2 uses SELECT *.
             ' Adding or moving a column in Tab1 shifts every index here. With fewer than 23
@@ -257,20 +257,20 @@ Public Class sader2
             TextBox25.Text = 0
         End If
     End Sub
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
+    Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
 
         TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
     End Sub
-    Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
+    Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
 
         TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
     End Sub
-    Private Sub TextBox16_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
+    Private Sub TextBox16_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
 
         TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
-    Sub textboxx()
+    Sub StyleFields()
 
 
         TextBox1.AutoSize = False
@@ -359,7 +359,7 @@ Public Class sader2
     ''' Call this only once per form instance. A second binding on the same control property throws,
     ''' and the Catch would show the error.
     ''' </summary>
-    Sub asd()
+    Sub LoadSettings()
         Try
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(New System.Globalization.CultureInfo("AR"))
             '-- LOAD Data
@@ -438,7 +438,7 @@ Public Class sader2
         End Using
 
     End Sub
-    Public Sub add()
+    Public Sub ClearFields()
         TextBox1.Clear()
         TextBox2.Clear()
         TextBox3.Clear()
@@ -513,9 +513,9 @@ Public Class sader2
         End If
     End Sub
     ''' <summary>
-    ''' Credentials and sender name come from the Tab2 fields bound in asd.
+    ''' Credentials and sender name come from the Tab2 fields bound in LoadSettings.
     ''' </summary>
-    Private Sub asd10()
+    Private Sub SendSms()
         Dim RES As String = SendMessage(TxtUserName.Text, TxtPassword.Text, ConvertToUnicode(txtMessage.Text), TxtSender.Text, txtNumbers.Text)
         ShowResult(RES)
     End Sub
@@ -775,7 +775,7 @@ Public Class sader2
                 Try
 
                     If CheckBox3.Checked = True Then
-                        asd10()
+                        SendSms()
 
                     End If
                 Catch ex As Exception
@@ -793,8 +793,8 @@ Public Class sader2
             Button2.Enabled = True
             Button4.Enabled = True
             ID_NOsader()
-            asd2()
-            add()
+            LoadRecords()
+            ClearFields()
             TextBox16.Focus()
 
         End Try
@@ -810,8 +810,8 @@ Public Class sader2
         Button2.Enabled = True
         Button4.Enabled = True
         ID_NOsader()
-        asd2()
-        add()
+        LoadRecords()
+        ClearFields()
         TextBox16.Focus()
     End Sub
 
@@ -819,7 +819,7 @@ Public Class sader2
         Try
 
             If CheckBox3.Checked = True Then
-                asd10()
+                SendSms()
 
             End If
         Catch ex As Exception

@@ -57,7 +57,7 @@ Public Class saderwared3
                 TextBox13.Enabled = False
                 TextBox25.Enabled = False
                 TextBox28.Enabled = False
-                Call add()
+                Call ClearFields()
                 TextBox13.Clear()
                 TextBox25.Clear()
                 TextBox28.Clear()
@@ -94,7 +94,7 @@ Public Class saderwared3
                 TextBox13.Focus()
                 TextBox25.Clear()
                 TextBox28.Clear()
-                asd2saderwared3()
+                FindByRecordNumber()
                 TextBox25.Enabled = False
                 TextBox28.Enabled = False
                 TextBox13.BackColor = Color.White
@@ -130,7 +130,7 @@ Public Class saderwared3
                 TextBox25.Focus()
                 TextBox13.Clear()
                 TextBox28.Clear()
-                asd2saderwared4()
+                FindByIdNumber()
                 TextBox13.Enabled = False
                 TextBox28.Enabled = False
                 TextBox13.BackColor = Color.Peru
@@ -166,7 +166,7 @@ Public Class saderwared3
                 TextBox28.Focus()
                 TextBox13.Clear()
                 TextBox25.Clear()
-                asd2saderwared5()
+                FindByTransactionNumber()
                 TextBox13.Enabled = False
                 TextBox25.Enabled = False
                 TextBox13.BackColor = Color.Peru
@@ -207,9 +207,9 @@ Public Class saderwared3
     End Function
     Private Sub saderwared3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MaximizeBox = False
-        ' asd binds CheckBox4 and CheckBox5 to Tab2, so it has to run before either box is read
-        ' below.
-        Call asd()
+        ' LoadSettings binds CheckBox4 and CheckBox5 to Tab2, so it has to run before either box is
+        ' read below.
+        Call LoadSettings()
 
         If CheckBox5.Checked = True Then
             Label7.Visible = True
@@ -229,12 +229,12 @@ Public Class saderwared3
             TextBox4.Width = 885
         End If
         Call ID_NO()
-        ' asd3 sets TextBox11, which pr uses as its HijriYear filter, so asd3 must run before pr.
-        ' Adding a binding to a property that is already bound throws, so pr can run only once per
-        ' form instance.
-        Call asd3()
+        ' LoadRecords sets TextBox11, which pr uses as its HijriYear filter, so it must run before
+        ' pr. Adding a binding to a property that is already bound throws, so pr can run only once
+        ' per form instance.
+        Call LoadRecords()
         Call pr()
-        Call add()
+        Call ClearFields()
         Button3.Visible = False
         txtNumbers.Visible = False
         TextBox25.Enabled = False
@@ -258,13 +258,13 @@ Public Class saderwared3
 
         End If
     End Sub
-    Public Sub asd3()  ' الدالة نتجية اضافة سجل جديد ودورة الايام وعدد الايام والاعوام
+    Public Sub LoadRecords()  ' الدالة نتجية اضافة سجل جديد ودورة الايام وعدد الايام والاعوام
 
         Try
             Try
 
                 TextBox13.Enabled = False
-                Call textboxx()
+                Call StyleFields()
                 ' The Hijri year, as Button4 stores it, whatever the culture's calendar.
                 TextBox11.Text = (New HijriCalendar).GetYear(Now())
 
@@ -313,7 +313,7 @@ Public Class saderwared3
 
     End Sub
     ''' <summary>
-    ''' A field that is entered and left empty holds "0". Button4_Click reads TextBox17 = "0" as
+    ''' A field that is entered and left empty holds "0". Button4_Enter reads TextBox17 = "0" as
     ''' meaning no sending party was given.
     ''' </summary>
     Private Sub TextBox6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.Enter
@@ -366,22 +366,22 @@ Public Class saderwared3
             TextBox20.Text = 0
         End If
     End Sub
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
+    Private Sub TextBox2_Enter_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
         ' Fills an empty field with today's date when it gains focus, so a found record keeps its
         ' dates. In a custom format "/" is replaced by the current culture's date separator. The
         ' year, month and day come from that culture's calendar.
         If TextBox2.Text = "" Then TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
-    Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
+    Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
         If TextBox5.Text = "" Then TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
-    Private Sub TextBox16_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
+    Private Sub TextBox16_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
         If TextBox16.Text = "" Then TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
-    Public Sub textboxx()
+    Public Sub StyleFields()
 
         ' A single-line TextBox ignores Height while AutoSize is on, so AutoSize is turned off
         ' first.
@@ -449,7 +449,7 @@ Public Class saderwared3
 
 
     End Sub
-    Public Sub asd()
+    Public Sub LoadSettings()
 
         Try
             ' Switches the keyboard input language to Arabic for the entry fields.
@@ -553,7 +553,7 @@ Public Class saderwared3
     ''' Clears the entry fields for a new record. TextBox13 and the hidden helper boxes are left as
     ''' they are.
     ''' </summary>
-    Public Sub add()
+    Public Sub ClearFields()
         TextBox1.Clear()
         TextBox2.Clear()
         TextBox3.Clear()
@@ -619,7 +619,7 @@ Public Class saderwared3
 
 
     End Sub
-    Public Sub asd2saderwared3()
+    Public Sub FindByRecordNumber()
         Try
 
             ' TextBox13 is bound to HijriID with OnPropertyChanged, so typing the search value
@@ -659,7 +659,7 @@ Public Class saderwared3
             MsgBox("أعد من جديد", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight, "البحث")
         End Try
     End Sub
-    Public Sub asd2saderwared4()
+    Public Sub FindByIdNumber()
         Try
 
             DataSet1.RejectChanges()
@@ -690,7 +690,7 @@ Public Class saderwared3
             MsgBox("أعد من جديد", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxRight, "البحث")
         End Try
     End Sub
-    Public Sub asd2saderwared5()
+    Public Sub FindByTransactionNumber()
         Try
 
             DataSet1.RejectChanges()
@@ -737,7 +737,7 @@ Public Class saderwared3
     ''' This handles Button3.Enter, so the save runs whenever the button gets focus. That includes
     ''' Tab, and Enter too, because ProcessCmdKey turns Enter into Tab. A mouse click is not needed.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Enter
+    Private Sub Button3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Enter
         ' Each Timer2 tick disables Button2 and hides Button3 and Button4, so after a save they
         ' stay hidden. Escape still returns to the main window.
         Timer2.Start()
@@ -765,10 +765,10 @@ Public Class saderwared3
     ''' This handles Button4.Enter. Tabbing out of TextBox20 (TabIndex 11) moves focus to Button4
     ''' (TabIndex 12) and inserts the record without a click.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Enter
+    Private Sub Button4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Enter
         Dim id As Integer
         Dim CurrentYear As Integer
-        Dim messagesss As String
+        Dim reply As String
         Try
             ' TextBox17 = "0" stores asd13 as "وارد" and asd17 as 0. Any other text stores
             ' "وارد/صادر" and 1.
@@ -838,10 +838,10 @@ Public Class saderwared3
 
                         ' The SMS quotes the HijriID just inserted.
                         TextBox29.Text = id + 1
-                        messagesss = SendMessage(TxtUserName.Text, TxtPassword.Text, _
+                        reply = SendMessage(TxtUserName.Text, TxtPassword.Text, _
                                ConvertToUnicode(TextBox16.Text & "-" & TextBox17.Text & "-برقم-" & TextBox29.Text), _
                                TxtSender.Text, TextBox27.Text)
-                        ShowResult(messagesss)
+                        ShowResult(reply)
                     End If
                 Catch ex As Exception
                     MsgBox("لم ترسل الرسائل")
@@ -910,7 +910,7 @@ Public Class saderwared3
         e.Handled = True
 
     End Sub
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
+    Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
         If TextBox1.Text = "" Then
             MsgBox(" يجب كتابة رقم المعاملة ")
             TextBox1.Focus()
@@ -924,7 +924,7 @@ Public Class saderwared3
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub asd10()
+    Private Sub SendSms()
         Dim msgRes As String
 
         ' Quotes TextBox13, the HijriID of the record found by search, and sends to the numbers
@@ -1141,7 +1141,7 @@ responseReader.ReadToEnd()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Call asd10()
+            Call SendSms()
         Catch ex As Exception
             MsgBox("لم ترسل الرسائل")
         End Try

@@ -37,7 +37,7 @@ Public Class serch_id
         ' instead of going to the base handler.
         Return True
     End Function
-    Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub serch_id_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
 
         ' The Hijri year, as the entry windows store it, and HijriYear is matched against it.

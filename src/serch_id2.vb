@@ -31,7 +31,7 @@ Public Class serch_id2
         End Select
         Return True
     End Function
-    Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub serch_id2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MaximizeBox = False
         ' The Hijri year, as the entry windows store it, whatever the culture's calendar.
         TextBox2.Text = New Globalization.HijriCalendar().GetYear(Date.Now)

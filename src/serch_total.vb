@@ -26,7 +26,7 @@ Public Class serch_total
         End Select
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
-    Private Sub serch_subject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub serch_total_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
         TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
         Functions.searchgrid(DataGridView1)

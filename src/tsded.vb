@@ -33,17 +33,17 @@ Public Class tsded
         End Select
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
-    Private Sub sader2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub tsded_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
         ' Mono does not size rows to their font, and draws no text taller than the row.
         DataGridView1.RowTemplate.Height = 30
         ' The four-digit year is formatted with the current culture's calendar. It is the
-        ' HijriYear value that asd sends to the query, so it must be set before asd runs.
+        ' HijriYear value that LoadRecords sends to the query, so it must be set before it runs.
         TextBox10.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
-        asd2()
-        ' asd does not open conn. Fill opens a closed connection itself and closes it again
+        LoadSettings()
+        ' LoadRecords does not open conn. Fill opens a closed connection itself and closes it again
         ' afterwards.
-        asd()
+        LoadRecords()
         ' The grid's last row is the empty new-row line, so 5 loaded records show 6 rows and give
         ' a count of 5.
         ToolStripLabel3.Text = DataGridView1.Rows.Count - 1
@@ -53,11 +53,11 @@ Public Class tsded
     ''' This runs on Enter, not on TextChanged. TextBox1 is bound to asd9 with OnPropertyChanged, so
     ''' entering the box writes today's date into the current row.
     ''' </summary>
-    Private Sub TextBox1_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter
+    Private Sub TextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter
         TextBox1.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
 
     End Sub
-    Public Sub textboxx()
+    Public Sub StyleFields()
         TextBox1.AutoSize = False
         TextBox1.Height = 30
         TextBox2.AutoSize = False
@@ -139,7 +139,7 @@ Public Class tsded
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         TextBox7.Text = "وارد/صادر"
     End Sub
-    Public Sub asd2()
+    Public Sub LoadSettings()
         Try
             conn.Open()
             Dim cmd As New OleDbCommand(" SELECT  e from Tab2 order by id", conn)
@@ -249,7 +249,7 @@ Public Class tsded
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Public Sub asd()
+    Public Sub LoadRecords()
 
         Try
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(New System.Globalization.CultureInfo("AR")) 'AR
@@ -267,8 +267,8 @@ Public Class tsded
             DataAdapter1.Fill(DataSet1, "Tab1")
             Me.BindingSource1 = New BindingSource(DataSet1, "Tab1")
             DataGridView1.DataSource = BindingSource1
-            ' A control property can be bound only once, so calling asd a second time on this form
-            ' throws.
+            ' A control property can be bound only once, so calling LoadRecords a second time on this
+            ' form throws.
             Label1.DataBindings.Add("Text", BindingSource1, "ID", True, DataSourceUpdateMode.OnPropertyChanged, "")
             TextBox4.DataBindings.Add("Text", BindingSource1, "asd3", True, DataSourceUpdateMode.OnPropertyChanged, "")
             TextBox3.DataBindings.Add("Text", BindingSource1, "asd4", True, DataSourceUpdateMode.OnPropertyChanged, "")
@@ -280,7 +280,7 @@ Public Class tsded
             TextBox11.DataBindings.Add("Text", BindingSource1, "asd17", True, DataSourceUpdateMode.OnPropertyChanged, "")
             TextBox10.DataBindings.Add("Text", BindingSource1, "HijriYear", True, DataSourceUpdateMode.OnPropertyChanged, "")
             TextBox9.DataBindings.Add("Text", BindingSource1, "HijriID", True, DataSourceUpdateMode.OnPropertyChanged, "")
-            textboxx()
+            StyleFields()
             ' These indexes follow the SELECT list: 0 ID, 7 asd13, 8 asd17, 9 HijriYear and 10
             ' HijriID. Reordering the columns shifts them all.
             DataGridView1.Columns.Item(0).Visible = False
@@ -331,7 +331,7 @@ Public Class tsded
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Errors are ignored here, including the case where BindingSource1 was never created
-        ' because asd failed.
+        ' because LoadRecords failed.
         On Error Resume Next
         DataSet1.RejectChanges()
         ' This shows all loaded rows again after a search.

@@ -60,7 +60,7 @@ Public Class wared2
         DataGridView1.RowTemplate.Height = 30
         ' This must run before the CheckBox2 test, because the binding sets Checked from column h
         ' of Tab2's first row.
-        asd()
+        LoadSettings()
         If CheckBox2.Checked = True Then
             Label9.Visible = True
             TextBox16.Visible = True
@@ -87,14 +87,14 @@ Public Class wared2
     End Sub
     Sub reloadasd()
         Try
-            Call textboxx()
+            Call StyleFields()
 
             ' DateTime.ToString uses the current culture's calendar, so this four-digit year
             ' depends on that culture. ReadDatabase2 filters HijriYear with this text.
             Me.TextBox11.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy")
             ToolStripLabel6.Text = MDIParent1.TextBox8.Text
 
-            Call add()
+            Call ClearFields()
             Call ReadDatabase2()
             'datagrid
             Me.DataGridView1.RowHeadersWidth = 30
@@ -224,16 +224,16 @@ Public Class wared2
         End If
     End Sub
 
-    Private Sub TextBox2_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
+    Private Sub TextBox2_Enter_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
         ' Every entry into the field replaces its text with today's date, so an edited date is
         ' lost if the field is focused again. Adding 0 days leaves the date unchanged.
         TextBox2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy/MM/dd")
     End Sub
-    Private Sub TextBox5_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
+    Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
         TextBox5.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy/MM/dd")
     End Sub
 
-    Sub textboxx()
+    Sub StyleFields()
         TextBox1.AutoSize = False
         TextBox1.Height = 30
         TextBox2.AutoSize = False
@@ -281,7 +281,7 @@ Public Class wared2
         TextBox16.Font = New Drawing.Font(TextBox16.Font.Name, 12, FontStyle.Bold)
 
     End Sub
-    Public Sub asd()
+    Public Sub LoadSettings()
         Try
             conn.Open()
             ' Only the first row of Tab2, ordered by id, drives the two checkboxes.
@@ -356,7 +356,7 @@ Public Class wared2
 
         conn.Close()
     End Sub
-    Sub add()
+    Sub ClearFields()
         TextBox1.Clear()
         TextBox2.Clear()
         TextBox3.Clear()
@@ -506,7 +506,7 @@ Public Class wared2
     ''' This is a second Enter handler on TextBox2. It sends focus back to the number field while
     ''' that field is empty.
     ''' </summary>
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
+    Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
         If TextBox1.Text = "" Then
             MsgBox(" يجب كتابة رقم المعاملة ")
             TextBox1.Focus()
