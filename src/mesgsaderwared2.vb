@@ -18,8 +18,8 @@ Public Class mesgsaderwared2
         Label1.Text = saderwared3.TextBox13.Text
         If saderwared3.CheckBox2.Checked = True Then
             Button1.Visible = False
-            ' Adding zero days leaves today's date, formatted as yyyy/MM/dd for the label.
-            TextBox1.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date()).ToString("yyyy/MM/dd")
+            ' Today's date, formatted as yyyy/MM/dd for the label.
+            TextBox1.Text = Date.Now.ToString("yyyy/MM/dd")
             BindRecordNumber()
             SlideIn()
             PrintLabel()
@@ -30,7 +30,7 @@ Public Class mesgsaderwared2
             conn.Close()
         Else
             Button1.Visible = True
-            TextBox1.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date()).ToString("yyyy/MM/dd")
+            TextBox1.Text = Date.Now.ToString("yyyy/MM/dd")
             BindRecordNumber()
             SlideIn()
             Wait(SlideWait)
@@ -137,11 +137,10 @@ Public Class mesgsaderwared2
         BindingSource1 = New BindingSource(DataSet1, "Tab1")
         ' A simple binding shows the current row, which is the first row here, so Label2 gets the
         ' HijriID of the lowest id.
-        Label2.DataBindings.Add("Text", (BindingSource1), "HijriID", True, DataSourceUpdateMode.OnPropertyChanged, "")
+        Label2.DataBindings.Add("Text", BindingSource1, "HijriID", True, DataSourceUpdateMode.OnPropertyChanged, "")
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Dim cod As New code
             ' These names must match text objects in the report. A failed lookup or print ends in
             ' the message box.
             Dim rptf As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("Text7")
@@ -175,8 +174,6 @@ Public Class mesgsaderwared2
 
     Sub PrintLabel()
         Try
-            Dim cod As New code
-
             Dim rptf As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("Text7")
             Dim rpfc1 As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("Text1")
             Dim rpfc2 As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("Text2")

@@ -23,7 +23,7 @@ Public Class sader2
         ' WParam of a key message holds the virtual key without modifiers, so Shift+Enter also
         ' becomes Tab. Enter in any TextBox, including the multiline txtNumbers, moves focus
         ' instead of adding a line.
-        If msg.WParam.ToInt32() = CInt(Keys.Enter) Then
+        If msg.WParam.ToInt32() = Keys.Enter Then
             If TypeOf Me.ActiveControl Is TextBox Then
                 SendKeys.Send("{Tab}")
                 Return True
@@ -200,7 +200,7 @@ Public Class sader2
         ' Rows.Count includes the new-row line, so one is subtracted to get this year's record
         ' count.
         ToolStripLabel10.Text = (DataGridView1.Rows.Count - 1)
-        ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+        ToolStripLabel2.Text = Date.Now.ToString("yyyy")
 
         ' Scrolls to the new row at the end. Making it the current cell of this sorted grid
         ' overflows the stack of Mono's DataGridView.
@@ -259,15 +259,15 @@ Public Class sader2
     End Sub
     Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
 
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        TextBox2.Text = Date.Now.ToString("yyyy/MM/dd")
     End Sub
     Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
 
-        TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        TextBox5.Text = Date.Now.ToString("yyyy/MM/dd")
     End Sub
     Private Sub TextBox16_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
 
-        TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        TextBox16.Text = Date.Now.ToString("yyyy/MM/dd")
 
     End Sub
     Sub StyleFields()
@@ -485,8 +485,6 @@ Public Class sader2
     Public Sub barcode()
 
         If CheckBox2.Checked = True Then
-            Dim frm As New code
-
             Dim tr As TextObject = rpt.ReportDefinition.ReportObjects("Text7")
             Dim t1 As TextObject = rpt.ReportDefinition.ReportObjects("Text1")
             Dim t2 As TextObject = rpt.ReportDefinition.ReportObjects("Text2")

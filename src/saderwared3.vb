@@ -286,7 +286,7 @@ Public Class saderwared3
             End Try
             ' Rows.Count includes the new-row placeholder, hence the minus one.
             ToolStripLabel3.Text = DataGridView1.Rows.Count - 1
-            ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            ToolStripLabel2.Text = Date.Now.ToString("yyyy")
 
 
             ' Scrolls to the new row at the end. Making it the current cell of this hidden grid
@@ -370,15 +370,15 @@ Public Class saderwared3
         ' Fills an empty field with today's date when it gains focus, so a found record keeps its
         ' dates. In a custom format "/" is replaced by the current culture's date separator. The
         ' year, month and day come from that culture's calendar.
-        If TextBox2.Text = "" Then TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        If TextBox2.Text = "" Then TextBox2.Text = Date.Now.ToString("yyyy/MM/dd")
 
     End Sub
     Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
-        If TextBox5.Text = "" Then TextBox5.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        If TextBox5.Text = "" Then TextBox5.Text = Date.Now.ToString("yyyy/MM/dd")
 
     End Sub
     Private Sub TextBox16_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox16.Enter
-        If TextBox16.Text = "" Then TextBox16.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        If TextBox16.Text = "" Then TextBox16.Text = Date.Now.ToString("yyyy/MM/dd")
 
     End Sub
     Public Sub StyleFields()

@@ -20,7 +20,6 @@ Public Class serch_id
                 End If
 
             Case Keys.Escape
-                '...my code for pressing escape key
                 Me.Refresh()
                 conn.Close()
                 MDIParent1.Show()
@@ -176,7 +175,6 @@ Public Class serch_id
             BookInfo.TextBox8.Text = TextBox2.Text
 
 
-            Dim k = New BookInfo
             BookInfo.MdiParent = Me.MdiParent
             BookInfo.Show()
         Catch ex As Exception

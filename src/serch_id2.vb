@@ -167,7 +167,6 @@ Public Class serch_id2
             BookInfo.TextBox8.Text = TextBox2.Text
 
 
-            Dim u As New BookInfo
             BookInfo.MdiParent = Me.MdiParent
             BookInfo.Show()
 

@@ -7,7 +7,7 @@ Public Class serch_subject
     ''' Handles Enter and Escape for the whole form before the focused control sees them.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Dim keyValue As Integer = CInt(msg.WParam.ToInt32())
+        Dim keyValue As Integer = msg.WParam.ToInt32()
 
         ' WParam 13 is Enter. In a text box it moves focus to the next control like Tab, and
         ' returning True stops the key from going further.
@@ -158,7 +158,6 @@ Public Class serch_subject
             BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(7).Value
             BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(12).Value
             BookInfo.TextBox8.Text = TextBox2.Text
-            Dim BookInfo1 As New BookInfo
             BookInfo.MdiParent = Me.MdiParent
             BookInfo.Show()
         Catch ex As Exception

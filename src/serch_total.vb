@@ -28,7 +28,7 @@ Public Class serch_total
     End Function
     Private Sub serch_total_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MaximizeBox = False
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+        TextBox2.Text = Date.Now.ToString("yyyy")
         Functions.searchgrid(DataGridView1)
         DataGridView1.DataSource = BindingSource1
         DataGridView1.DataMember = "Tab1"
@@ -113,7 +113,7 @@ Public Class serch_total
     Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Try
 
-            TextBox2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            TextBox2.Text = Date.Now.ToString("yyyy")
 
             ' Cleared so each keystroke replaces the rows rather than adding to them.
             ds.Clear()

@@ -15,7 +15,7 @@ Public Class tsded
         ' Enter is compared through WParam rather than keyData. In a TextBox it is turned into
         ' Tab, so focus moves to the next field, and returning True stops the key going any
         ' further.
-        If msg.WParam.ToInt32() = CInt(Keys.Enter) Then
+        If msg.WParam.ToInt32() = Keys.Enter Then
             If TypeOf (Me.ActiveControl) Is TextBox Then
                 SendKeys.Send("{Tab}")
                 Return True
@@ -39,7 +39,7 @@ Public Class tsded
         DataGridView1.RowTemplate.Height = 30
         ' The four-digit year is formatted with the current culture's calendar. It is the
         ' HijriYear value that LoadRecords sends to the query, so it must be set before it runs.
-        TextBox10.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+        TextBox10.Text = Date.Now.ToString("yyyy")
         LoadSettings()
         ' LoadRecords does not open conn. Fill opens a closed connection itself and closes it again
         ' afterwards.
@@ -54,7 +54,7 @@ Public Class tsded
     ''' entering the box writes today's date into the current row.
     ''' </summary>
     Private Sub TextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter
-        TextBox1.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy/MM/dd")
+        TextBox1.Text = Date.Now.ToString("yyyy/MM/dd")
 
     End Sub
     Public Sub StyleFields()
@@ -311,7 +311,7 @@ Public Class tsded
             DataGridView1.Columns(5).DisplayIndex = 1
             DataGridView1.Columns(6).DisplayIndex = 6
             DataGridView1.Columns(10).DisplayIndex = 0
-            ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, Date.Now.Date).ToString("yyyy")
+            ToolStripLabel2.Text = Date.Now.ToString("yyyy")
 
             DataGridView1.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             DataGridView1.Columns.Item(6).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill

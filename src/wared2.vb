@@ -161,7 +161,7 @@ Public Class wared2
         ' Subtracting 1 leaves out the blank new row, so an empty table shows 0. This runs even
         ' when the layout above fails.
         ToolStripLabel3.Text = DataGridView1.Rows.Count - 1
-        ToolStripLabel2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy")
+        ToolStripLabel2.Text = Date.Now.ToString("yyyy")
         ToolStripLabel6.Text = MDIParent1.TextBox8.Text
         Call conn.Close()
     End Sub
@@ -179,7 +179,6 @@ Public Class wared2
             BookInfo.TextBox10.Text = DataGridView1.CurrentRow.Cells(12).Value
             BookInfo.TextBox11.Text = DataGridView1.CurrentRow.Cells(22).Value
 
-            Dim book As New BookInfo
             BookInfo.ShowDialog()
 
         Catch ex As Exception
@@ -226,11 +225,11 @@ Public Class wared2
 
     Private Sub TextBox2_Enter_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Enter
         ' Every entry into the field replaces its text with today's date, so an edited date is
-        ' lost if the field is focused again. Adding 0 days leaves the date unchanged.
-        TextBox2.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy/MM/dd")
+        ' lost if the field is focused again.
+        TextBox2.Text = Date.Now.ToString("yyyy/MM/dd")
     End Sub
     Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Enter
-        TextBox5.Text = DateAdd(DateInterval.Day, 0, System.DateTime.Now.Date).ToString("yyyy/MM/dd")
+        TextBox5.Text = Date.Now.ToString("yyyy/MM/dd")
     End Sub
 
     Sub StyleFields()
@@ -375,7 +374,6 @@ Public Class wared2
     End Sub
     Public Sub barcode()
         Try
-            Dim wa As New code
             ' These text objects are looked up by name, so the names must match the objects in
             ' CrystalReport1.
             Dim bar7 As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("Text7")
