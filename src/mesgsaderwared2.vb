@@ -126,8 +126,7 @@ Public Class mesgsaderwared2
 
     Sub BindRecordNumber()
 
-        Dim s As String = "SELECT HijriID FROM Tab1 order by id"
-        Dim command As New OleDbCommand(s, conn)
+        Dim command As New OleDbCommand("SELECT HijriID FROM Tab1 order by id", conn)
 
 
         DataAdapter1 = New OleDbDataAdapter(command)

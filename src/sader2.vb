@@ -569,8 +569,6 @@ Public Class sader2
 
     ' دالة استعلام عن الرصيد
     Private Sub GetBalance(ByVal username As String, ByVal password As String)
-        Dim i As Integer = 0
-
         Dim request As HttpWebRequest = CType(HttpWebRequest.Create(My.Settings.SmsGateway & "balance.php"), HttpWebRequest)
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"
@@ -623,8 +621,6 @@ Public Class sader2
 
     ' دالة إرسال الرسائل
     Public Function SendMessage(ByVal username As String, ByVal password As String, ByVal msg As String, ByVal sender As String, ByVal numbers As String) As String
-        Dim i As Integer = 0
-
         Dim request As HttpWebRequest = CType(HttpWebRequest.Create(My.Settings.SmsGateway & "msgSend.php"), HttpWebRequest)
         request.Method = "POST"
         request.ContentType = "application/x-www-form-urlencoded"

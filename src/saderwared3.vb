@@ -459,7 +459,7 @@ Public Class saderwared3
 
             DataAdapter2 = New OleDb.OleDbDataAdapter(command2)
 
-            Dim objcommand As New OleDb.OleDbCommandBuilder(DataAdapter2)
+            Dim builder As New OleDb.OleDbCommandBuilder(DataAdapter2)
             DataSet2 = New DataSet
 
             DataAdapter2.Fill(DataSet2, "Tab2")
@@ -533,8 +533,8 @@ Public Class saderwared3
             com2.Connection = conn
 
             conn.Open()
-            Dim myCout As Integer = com2.ExecuteScalar()
-            TextBox10.Text = myCout
+            Dim count As Integer = com2.ExecuteScalar()
+            TextBox10.Text = count
             ' TextBox10.Text + 1 is numeric addition in VB, so a count of 240 gives ID 241. The ID
             ' comes from the row count across all years, not from a maximum.
             Label11.Text = TextBox10.Text + 1
@@ -580,7 +580,7 @@ Public Class saderwared3
             command.Parameters.AddWithValue("@HijriYear", "%" & TextBox11.Text & "%")
 
             DataAdapter1 = New OleDb.OleDbDataAdapter(command)
-            Dim objcommand11 As New OleDb.OleDbCommandBuilder(DataAdapter1)
+            Dim builder As New OleDb.OleDbCommandBuilder(DataAdapter1)
             DataSet1 = New DataSet
 
             DataAdapter1.Fill(DataSet1, "Tab1")
@@ -975,7 +975,6 @@ Public Class saderwared3
 
 
     Private Sub GetBalance(ByVal username As String, ByVal password As String)
-        Dim res As Integer = 0
         Dim url As String = My.Settings.SmsGateway & "balance.php"
         Dim myHttpWebRequest As HttpWebRequest = CType(HttpWebRequest.Create(url), HttpWebRequest)
 
@@ -1032,7 +1031,6 @@ Public Class saderwared3
                       ByVal numbers As String) As String
 
 
-        Dim res As Integer = 0
         Dim url As String = My.Settings.SmsGateway & "msgSend.php"
         Dim myHttpWebRequest As HttpWebRequest = _
 CType(HttpWebRequest.Create(url), HttpWebRequest)
@@ -1160,17 +1158,17 @@ responseReader.ReadToEnd()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim messagesaderwared2 As String
+        Dim reply As String
         Try
 
 
             ' Builds the same text as the insert path, quoting the number after ToolStripLabel8,
             ' and sends it to the recipients in TextBox27.
             TextBox29.Text = CDbl(ToolStripLabel8.Text) + 1
-            messagesaderwared2 = SendMessage(TxtUserName.Text, TxtPassword.Text, _
+            reply = SendMessage(TxtUserName.Text, TxtPassword.Text, _
                    ConvertToUnicode(TextBox16.Text & "-" & TextBox17.Text & "-برقم-" & TextBox29.Text), _
                    TxtSender.Text, TextBox27.Text)
-            ShowResult(messagesaderwared2)
+            ShowResult(reply)
         Catch ex As Exception
             MsgBox("لم ترسل الرسائل")
         End Try

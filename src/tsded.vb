@@ -71,64 +71,47 @@ Public Class tsded
         TextBox6.AutoSize = False
         TextBox6.Height = 30
 
-        Dim fnt As Font = Me.TextBox1.Font
-        Me.TextBox1.Font = New Font(fnt.Name, 12, FontStyle.Bold)
+        Me.TextBox1.Font = New Font(Me.TextBox1.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt_2 As Font = Me.Label4.Font
-        Me.Label4.Font = New Font(fnt_2.Name, 12, FontStyle.Bold)
+        Me.Label4.Font = New Font(Me.Label4.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt_3 As Font = Me.Label5.Font
-        Me.Label5.Font = New Font(fnt_3.Name, 12, FontStyle.Bold)
+        Me.Label5.Font = New Font(Me.Label5.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt_4 As Font = Me.Label6.Font
-        Me.Label6.Font = New Font(fnt_4.Name, 12, FontStyle.Bold)
+        Me.Label6.Font = New Font(Me.Label6.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt_5 As Font = Me.Label7.Font
-        Me.Label7.Font = New Font(fnt_5.Name, 12, FontStyle.Bold)
+        Me.Label7.Font = New Font(Me.Label7.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt_6 As Font = Me.Label8.Font
-        Me.Label8.Font = New Font(fnt_6.Name, 12, FontStyle.Bold)
+        Me.Label8.Font = New Font(Me.Label8.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt7 As Font = Me.Label9.Font
-        Me.Label9.Font = New Font(fnt7.Name, 12, FontStyle.Bold)
+        Me.Label9.Font = New Font(Me.Label9.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt8 As Font = Me.TextBox1.Font
-        Me.TextBox1.Font = New Font(fnt8.Name, 12, FontStyle.Bold)
+        Me.TextBox1.Font = New Font(Me.TextBox1.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt9 As Font = Me.TextBox2.Font
-        Me.TextBox2.Font = New Font(fnt9.Name, 12, FontStyle.Bold)
+        Me.TextBox2.Font = New Font(Me.TextBox2.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt10 As Font = Me.TextBox3.Font
-        Me.TextBox3.Font = New Font(fnt10.Name, 12, FontStyle.Bold)
+        Me.TextBox3.Font = New Font(Me.TextBox3.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt11 As Font = Me.TextBox4.Font
-        Me.TextBox4.Font = New Font(fnt11.Name, 12, FontStyle.Bold)
+        Me.TextBox4.Font = New Font(Me.TextBox4.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt12 As Font = Me.TextBox5.Font
-        Me.TextBox5.Font = New Font(fnt12.Name, 12, FontStyle.Bold)
+        Me.TextBox5.Font = New Font(Me.TextBox5.Font.Name, 12, FontStyle.Bold)
 
 
-        Dim fnt13 As Font = Me.TextBox6.Font
-        Me.TextBox6.Font = New Font(fnt13.Name, 12, FontStyle.Bold)
+        Me.TextBox6.Font = New Font(Me.TextBox6.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt14 As Font = Me.ToolStripLabel1.Font
-        Me.ToolStripLabel1.Font = New Font(fnt14.Name, 12, FontStyle.Bold)
+        Me.ToolStripLabel1.Font = New Font(Me.ToolStripLabel1.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt15 As Font = Me.ToolStripLabel2.Font
-        Me.ToolStripLabel2.Font = New Font(fnt15.Name, 12, FontStyle.Bold)
+        Me.ToolStripLabel2.Font = New Font(Me.ToolStripLabel2.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt16 As Font = Me.ToolStripLabel4.Font
-        Me.ToolStripLabel4.Font = New Font(fnt16.Name, 12, FontStyle.Bold)
+        Me.ToolStripLabel4.Font = New Font(Me.ToolStripLabel4.Font.Name, 12, FontStyle.Bold)
 
-        Dim fnt17 As Font = Me.ToolStripLabel3.Font
-        Me.ToolStripLabel3.Font = New Font(fnt17.Name, 12, FontStyle.Bold)
+        Me.ToolStripLabel3.Font = New Font(Me.ToolStripLabel3.Font.Name, 12, FontStyle.Bold)
 
     End Sub
 

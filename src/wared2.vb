@@ -284,8 +284,8 @@ Public Class wared2
         Try
             conn.Open()
             ' Only the first row of Tab2, ordered by id, drives the two checkboxes.
-            Dim con As New OleDbCommand(" SELECT  e,h from Tab2 order by id", conn)
-            DataAdapter2 = New OleDb.OleDbDataAdapter(con)
+            Dim cmd As New OleDbCommand(" SELECT  e,h from Tab2 order by id", conn)
+            DataAdapter2 = New OleDb.OleDbDataAdapter(cmd)
             Dim cb As New OleDbCommandBuilder(DataAdapter2)
             DataSet2 = New DataSet()
             DataAdapter2.Fill(DataSet2, "Tab2")
