@@ -36,4 +36,26 @@ Module Functions
         grid.AllowUserToAddRows = False
     End Sub
 
+    ''' <summary>
+    ''' Opens BookInfo on the row clicked in a search. The searches' cells follow their select list,
+    ''' where 0 is ID and 12 is asd11; year is the one their grid lists.
+    ''' </summary>
+    Public Sub searchbookinfo(ByVal search As Form, ByVal row As DataGridViewRow, ByVal year As String)
+        Try
+            BookInfo.TextBox1.Text = row.Cells(1).Value
+            BookInfo.TextBox2.Text = row.Cells(2).Value
+            BookInfo.TextBox3.Text = row.Cells(3).Value
+            BookInfo.TextBox4.Text = row.Cells(4).Value
+            BookInfo.TextBox5.Text = row.Cells(5).Value
+            BookInfo.TextBox6.Text = row.Cells(6).Value
+            BookInfo.TextBox7.Text = row.Cells(7).Value
+            BookInfo.TextBox9.Text = row.Cells(12).Value
+            BookInfo.TextBox8.Text = year
+            BookInfo.MdiParent = search.MdiParent
+            BookInfo.Show()
+        Catch ex As Exception
+            MsgBox("اختر صف أخر")
+        End Try
+    End Sub
+
 End Module

@@ -146,24 +146,7 @@ Public Class serch_subject
     End Sub
 
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
-        Try
-            ' Cells follow the select list, where 0 is ID and 12 is asd11. The grid lists only the
-            ' year in TextBox2.
-            BookInfo.TextBox1.Text = DataGridView1.CurrentRow.Cells(1).Value
-            BookInfo.TextBox2.Text = DataGridView1.CurrentRow.Cells(2).Value
-            BookInfo.TextBox3.Text = DataGridView1.CurrentRow.Cells(3).Value
-            BookInfo.TextBox4.Text = DataGridView1.CurrentRow.Cells(4).Value
-            BookInfo.TextBox5.Text = DataGridView1.CurrentRow.Cells(5).Value
-            BookInfo.TextBox6.Text = DataGridView1.CurrentRow.Cells(6).Value
-            BookInfo.TextBox7.Text = DataGridView1.CurrentRow.Cells(7).Value
-            BookInfo.TextBox9.Text = DataGridView1.CurrentRow.Cells(12).Value
-            BookInfo.TextBox8.Text = TextBox2.Text
-            BookInfo.MdiParent = Me.MdiParent
-            BookInfo.Show()
-        Catch ex As Exception
-
-            MsgBox("اختر صف أخر")
-        End Try
+        Functions.searchbookinfo(Me, DataGridView1.CurrentRow, TextBox2.Text)
     End Sub
 
     Private Sub DataGridView1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
