@@ -786,6 +786,9 @@ Public Class saderwared3
             ' twice. Neither is re-enabled in this form.
             Button2.Enabled = False
             Button4.Enabled = False
+            ' Mono leaves the focus on the disabled button, where Escape no longer reaches
+            ' ProcessCmdKey.
+            TextBox1.Focus()
             CurrentYear = (New HijriCalendar).GetYear(Now())
             id = Me.GetMaxHijriID(CurrentYear)
 

@@ -44,9 +44,9 @@ Public Class tsded
         ' LoadRecords does not open conn. Fill opens a closed connection itself and closes it again
         ' afterwards.
         LoadRecords()
-        ' The grid's last row is the empty new-row line, so 5 loaded records show 6 rows and give
-        ' a count of 5.
-        ToolStripLabel3.Text = DataGridView1.Rows.Count - 1
+        ' The grid offers no new row, which a search with no match would leave to be settled, so
+        ' its rows are the loaded records.
+        ToolStripLabel3.Text = DataGridView1.Rows.Count
     End Sub
 
     ''' <summary>
@@ -223,6 +223,9 @@ Public Class tsded
             MsgBox("تمت عملية حفظ قاعدة البيانات بنجاح", MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information, "نجاح الحفظ")
             Button1.Enabled = False
             Button3.Enabled = False
+            ' Mono leaves the focus on the disabled button, where Escape no longer reaches
+            ' ProcessCmdKey.
+            TextBox12.Focus()
             conn.Close()
             ' The image is read from a path relative to the working directory. If the file is
             ' missing, the error reaches the Catch, but the save has already been written.

@@ -11,6 +11,9 @@ Public Class DialogTests
                    Assert.Equal("2", t.ToolStripLabel3.Text)
                    t.Button2.PerformClick()
                    Assert.True(ui.Saw("الرجاء ادخال قيمة للبحث عنها"))
+                   t.TextBox12.Text = "9"
+                   t.Button2.PerformClick()
+                   Assert.True(ui.Saw("لم يتم العثور على شيء"))
                    t.TextBox12.Text = "2"
                    t.Button2.PerformClick()
                    Assert.Equal("2", t.TextBox9.Text)
@@ -18,23 +21,12 @@ Public Class DialogTests
                    Assert.True(ui.Saw("تمت عملية حفظ قاعدة البيانات بنجاح"))
                    Assert.Equal(1L, Ui.Sql("select asd17 from Tab1 where ID = 2"))
                    Assert.Equal(0L, Ui.Sql("select asd17 from Tab1 where ID = 1"))
+                   Assert.Equal(3L, Ui.Sql("select count(*) from Tab1"))
                    t.Button4.PerformClick()
-                   Assert.Equal(2, t.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                   Assert.Equal(2, t.DataGridView1.Rows.Count)
                    Ui.Key(t, Keys.Escape)
                    MyProject.Forms.MDIParent1.Button4.PerformClick()
                    Assert.Equal("1", MyProject.Forms.tsded.ToolStripLabel3.Text)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TsdedWithNothingToSettleSaysANumberIsNotFound()
-        Ui.Run(Sub(ui)
-                   Ui.AddRecord(1, 1, settled:=1)
-                   MyProject.Forms.MDIParent1.Show()
-                   MyProject.Forms.MDIParent1.Button4.PerformClick()
-                   MyProject.Forms.tsded.TextBox12.Text = "1"
-                   MyProject.Forms.tsded.Button2.PerformClick()
-                   Assert.True(ui.Saw("لم يتم العثور على شيء"), String.Join(";", ui.Seen))
                End Sub)
     End Sub
 
