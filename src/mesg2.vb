@@ -16,7 +16,8 @@ Public Class mesg2
         pctImage.Visible = Image IsNot Nothing
     End Sub
 
-    Private Sub mesg2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ''' <summary>Runs on Shown, not Load: Mono maps a form only after Load returns.</summary>
+    Private Sub mesg2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' Arabic UI cultures put the notice in the left corner, others in the right one.
         If System.Threading.Thread.CurrentThread.CurrentUICulture.EnglishName.StartsWith("Arabic") Then
             Me.Left = SideMargin

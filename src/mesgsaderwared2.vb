@@ -13,7 +13,8 @@ Public Class mesgsaderwared2
     Dim rpt As New CrystalReport1
     
 
-    Private Sub mesgsaderwared2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ' Shown, not Load: Mono maps a form only after Load returns, so the notice would stay unseen.
+    Private Sub mesgsaderwared2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Label4.Text = MDIParent1.ToolStripStatusLabel14.Text
         Label1.Text = saderwared3.TextBox13.Text
         If saderwared3.CheckBox2.Checked = True Then
@@ -106,7 +107,7 @@ Public Class mesgsaderwared2
             Wait(SlideSpeed)
         Next
         saderwared3.Dispose()
-        ' ShowDialog blocks, so this form closes, and Load goes on to conn.Close, only after the
+        ' ShowDialog blocks, so this form closes, and Shown goes on to conn.Close, only after the
         ' reopened entry screen is closed.
         saderwared3.ShowDialog()
         Me.Close()
@@ -189,7 +190,7 @@ Public Class mesgsaderwared2
             ' The asterisks are the start/stop characters a Code 39 barcode font expects. Trim
             ' keeps spaces out of the bars.
             rpfc5.Text = "*" & saderwared3.TextBox13.Text.Trim & "*"
-            ' Label4 holds the value copied from ToolStripStatusLabel14 in Load.
+            ' Label4 holds the value copied from ToolStripStatusLabel14 in Shown.
             rpfc6.Text = Label4.Text
             rpfs.Text = saderwared3.TextBox13.Text
             rpfc3.Text = MDIParent1.ToolStripStatusLabel6.Text

@@ -786,9 +786,6 @@ Public Class saderwared3
             ' twice. Neither is re-enabled in this form.
             Button2.Enabled = False
             Button4.Enabled = False
-            ' Mono leaves the focus on the disabled button, where Escape no longer reaches
-            ' ProcessCmdKey.
-            TextBox1.Focus()
             CurrentYear = (New HijriCalendar).GetYear(Now())
             id = Me.GetMaxHijriID(CurrentYear)
 
@@ -868,6 +865,9 @@ Public Class saderwared3
 
             conn.Close()
         End If
+        ' Mono leaves the focus on the disabled button, where Escape no longer reaches
+        ' ProcessCmdKey. It moves once a click's mouse-down, which would take it back, is done.
+        BeginInvoke(New MethodInvoker(AddressOf TextBox1.Focus))
     End Sub
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Button2.Enabled = False

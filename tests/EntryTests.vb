@@ -59,7 +59,11 @@ Public Class EntryTests
                    Ui.Sql("update Tab2 set e = 1")
                    MyProject.Forms.MDIParent1.TextBox1.Text = "مكتب الاتصالات"
                    Dim w = OpenWared2()
-                   FillAndSave(w, "555")
+                   Dim noticeDrawn = False
+                   Using Ui.WhenDrawn(Of mesg2)(Sub(notice) noticeDrawn = True)
+                       FillAndSave(w, "555")
+                   End Using
+                   Assert.True(noticeDrawn)
                    Dim printed = ui.Printed.ToString()
                    Assert.Contains("Text7: مكتب الاتصالات", printed)
                    Assert.Contains("Text1: وارد", printed)

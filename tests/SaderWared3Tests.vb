@@ -12,9 +12,12 @@ Public Class SaderWared3Tests
                    Ui.AddRecord(1, 5)
                    Dim s = Open()
                    Ui.Key(s, Keys.F1)
-                   Ui.Raise(s.Button4, "OnEnter", EventArgs.Empty)
+                   Ui.Click(s.Button4)
+                   Ui.Pump(100)
                    Assert.True(ui.Saw("يجب تعبئة ملف الحفظ"))
                    Assert.Equal(1L, Ui.Sql("select count(*) from Tab1"))
+                   ' Escape reaches ProcessCmdKey only from a field that can take keys.
+                   Assert.Same(s.TextBox1, s.ActiveControl)
                    Ui.Key(s, Keys.Escape)
                    s = Open()
                    Ui.Key(s, Keys.F1)
@@ -80,9 +83,7 @@ Public Class SaderWared3Tests
                    Assert.True(MyProject.Forms.MDIParent1.Enabled)
                    ' Saved by a mouse click, left with the exit button.
                    ui.OnDialog = Sub(f) DirectCast(f, saderwared3).Button2.PerformClick()
-                   Dim button = edit("بالفأرة").Button3
-                   button.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
-                       button, New Object() {Message.Create(button.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+                   Ui.Click(edit("بالفأرة").Button3)
                    Ui.Pump(100)
                    Assert.True(MyProject.Forms.MDIParent1.Enabled)
                    Assert.Equal("بالفأرة", Ui.Sql("select asd4 from Tab1 where ID = 1"))
@@ -107,6 +108,23 @@ Public Class SaderWared3Tests
                    Assert.Equal("وارد/ صادر", Ui.Sql("select asd13 from Tab1 where ID = 1"))
                    Assert.Contains("Text9: 1", ui.Printed.ToString())
                    Assert.Contains("Text5: *1*", ui.Printed.ToString())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheReplyNoticePrintsTheLabelFromItsButton()
+        Ui.Run(Sub(ui)
+                   Ui.AddRecord(1, 1)
+                   Dim s = Open()
+                   Ui.Key(s, Keys.F2)
+                   s.TextBox13.Text = "1"
+                   Ui.Key(s, Keys.F2)
+                   ' The button is pressed once the notice is drawn on screen.
+                   Using Ui.WhenDrawn(Of mesgsaderwared2)(Sub(notice) notice.Button1.PerformClick())
+                       Ui.Raise(s.Button3, "OnEnter", EventArgs.Empty)
+                       Ui.Pump(100)
+                   End Using
+                   Assert.Contains("Text9: 1", ui.Printed.ToString())
                End Sub)
     End Sub
 End Class

@@ -96,6 +96,28 @@ Public Class Ui
         Return form.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {msg, keyData})
     End Function
 
+    ''' <summary>Runs the action once a window of type T has drawn itself; Mono draws only a window on screen.</summary>
+    Public Shared Function WhenDrawn(Of T As Form)(ByVal action As Action(Of T)) As Timer
+        Dim hooked As T = Nothing
+        Dim painted = False
+        Dim watch As New Timer With {.Interval = 100}
+        AddHandler watch.Tick, Sub()
+                                   Dim window = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If window Is Nothing Then Return
+                                   If painted Then watch.Stop() : action(window) : Return
+                                   If window IsNot hooked Then hooked = window : AddHandler window.Paint, Sub() painted = True
+                                   window.Refresh()
+                               End Sub
+        watch.Start()
+        Return watch
+    End Function
+
+    ''' <summary>Presses the left mouse button on a control, as its window receives it.</summary>
+    Public Shared Sub Click(ByVal control As Control)
+        control.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
+            control, New Object() {Message.Create(control.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+    End Sub
+
     ''' <summary>Raises a control's event through its protected On... method.</summary>
     Public Shared Sub Raise(ByVal control As Object, ByVal method As String, ByVal args As EventArgs)
         Dim m = control.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) x.Name = method AndAlso x.GetParameters().Length = 1)
