@@ -6,6 +6,15 @@ Public Class SaderWared3Tests
         Return MyProject.Forms.saderwared3
     End Function
 
+    ''' <summary>Opens the window and finds a record by its number with F2.</summary>
+    Private Shared Function OpenRecord(ByVal number As String) As saderwared3
+        Dim s = Open()
+        Ui.Key(s, Keys.F2)
+        s.TextBox13.Text = number
+        Ui.Key(s, Keys.F2)
+        Return s
+    End Function
+
     <Fact>
     Public Sub F1NewRecordIsSavedWhenTabbingOntoButton4()
         Ui.Run(Sub(ui)
@@ -41,10 +50,7 @@ Public Class SaderWared3Tests
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1, subject:="أول", idCard:="1010")
                    Ui.AddRecord(2, 2, subject:="ثاني", idCard:="2020")
-                   Dim s = Open()
-                   Ui.Key(s, Keys.F2)
-                   s.TextBox13.Text = "2"
-                   Ui.Key(s, Keys.F2)
+                   Dim s = OpenRecord("2")
                    Assert.Equal("ثاني", s.TextBox4.Text)
                    Ui.Raise(s.TextBox5, "OnEnter", EventArgs.Empty)
                    Assert.Equal("1447/01/01", s.TextBox5.Text)
@@ -69,10 +75,7 @@ Public Class SaderWared3Tests
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1)
                    Dim edit = Function(subject As String) As saderwared3
-                                  Dim s = Open()
-                                  Ui.Key(s, Keys.F2)
-                                  s.TextBox13.Text = "1"
-                                  Ui.Key(s, Keys.F2)
+                                  Dim s = OpenRecord("1")
                                   s.TextBox4.Text = subject
                                   Return s
                               End Function
@@ -96,10 +99,7 @@ Public Class SaderWared3Tests
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1, subject:="قديم")
                    Ui.Sql("update Tab2 set e = 1")
-                   Dim s = Open()
-                   Ui.Key(s, Keys.F2)
-                   s.TextBox13.Text = "1"
-                   Ui.Key(s, Keys.F2)
+                   Dim s = OpenRecord("1")
                    s.TextBox4.Text = "جديد"
                    Ui.Raise(s.Button3, "OnEnter", EventArgs.Empty)
                    Ui.Pump(100)
@@ -115,10 +115,7 @@ Public Class SaderWared3Tests
     Public Sub TheReplyNoticePrintsTheLabelFromItsButton()
         Ui.Run(Sub(ui)
                    Ui.AddRecord(1, 1)
-                   Dim s = Open()
-                   Ui.Key(s, Keys.F2)
-                   s.TextBox13.Text = "1"
-                   Ui.Key(s, Keys.F2)
+                   Dim s = OpenRecord("1")
                    ' The button is pressed once the notice is drawn on screen.
                    Using Ui.WhenDrawn(Of mesgsaderwared2)(Sub(notice) notice.Button1.PerformClick())
                        Ui.Raise(s.Button3, "OnEnter", EventArgs.Empty)
